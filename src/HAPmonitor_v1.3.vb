@@ -4,7 +4,6 @@ Imports System.Threading
 Partial Public Class HAPmonitor_v1
     Inherits System.Windows.Forms.Form
 
-    Dim ISEL As String
     ''' <summary>
     ''' Returns whatever ReadExisting has buffered while the port is open. Once the port is closed
     ''' it resets the connection screen and returns Nothing, so callers must handle a Nothing

@@ -6,7 +6,6 @@ Imports System.IO.Ports
 Partial Public Class HAPmonitor_v1
     Inherits System.Windows.Forms.Form
 
-    Dim ALPV As String
 
     ''' <summary>
     ''' Rows are matched by position only, so each text depends on the grid keeping this row order.

@@ -2,8 +2,6 @@ Partial Public Class HAPmonitor_v1
     Inherits System.Windows.Forms.Form
 
     '-------------------------------------------------------------------------------------------------------------------------
-    Private err_code As String
-    Private err_code2 As String
 
     ''' <summary>
     ''' Polls the internal error bits (5010) and the analyzer error bits (5012). Then it checks

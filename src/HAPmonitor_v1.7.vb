@@ -1,7 +1,6 @@
 Partial Public Class HAPmonitor_v1
     Inherits System.Windows.Forms.Form
 
-    Dim SV As String
 
 
     ''' <summary>

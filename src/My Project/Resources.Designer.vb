@@ -1,0 +1,31 @@
+Option Strict On
+Option Explicit On
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  The project's resources (Resources.resx), looked up by name.
+    '''</summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+    Friend Module Resources
+
+        Private resourceMan As Global.System.Resources.ResourceManager
+
+        Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    resourceMan = New Global.System.Resources.ResourceManager("HAPmonitor_v2.Resources", GetType(Resources).Assembly)
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        Friend ReadOnly Property D3logo() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("D3logo"), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+    End Module
+
+End Namespace
