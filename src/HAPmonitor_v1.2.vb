@@ -121,7 +121,7 @@ Partial Public Class HAPmonitor_v1
                         ComboBox_Parity.Enabled = False
                         ComboBox_StopBits.Enabled = False
                         NumericUpDown_ReadTimeout.Enabled = False
-                        ComboBox_COMports.Enabled = False
+                        ComboBox_comport.Enabled = False
 
                         ' Enabling the timer is the last step inside the Try, so it runs only when
                         ' every property assignment and Open have succeeded. The check after this
@@ -157,7 +157,7 @@ Partial Public Class HAPmonitor_v1
             ComboBox_Parity.Enabled = True
             ComboBox_StopBits.Enabled = True
             NumericUpDown_ReadTimeout.Enabled = True
-            ComboBox_COMports.Enabled = True
+            ComboBox_comport.Enabled = True
 
 
             ' TabPage6 is removed here, but the connect path does not insert it, so this method

@@ -32,7 +32,7 @@ Partial Public Class HAPmonitor_v1
             ComboBox_Parity.Enabled = True
             ComboBox_StopBits.Enabled = True
             NumericUpDown_ReadTimeout.Enabled = True
-            ComboBox_COMports.Enabled = True
+            ComboBox_comport.Enabled = True
             ' Both timers stop before the message box. A Forms timer can still tick while a modal
             ' dialog is open, and this stops the reset and message from running again.
             Timer_getTemp.Enabled = False
@@ -340,7 +340,7 @@ Partial Public Class HAPmonitor_v1
             ComboBox_Parity.Enabled = True
             ComboBox_StopBits.Enabled = True
             NumericUpDown_ReadTimeout.Enabled = True
-            ComboBox_COMports.Enabled = True
+            ComboBox_comport.Enabled = True
             Timer_getTemp.Enabled = False
             Timer_geterr.Enabled = False
             Try

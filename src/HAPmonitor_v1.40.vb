@@ -267,7 +267,7 @@ Partial Public Class HAPmonitor_v1
                             ComboBox_Parity.Enabled = True
                             ComboBox_StopBits.Enabled = True
                             NumericUpDown_ReadTimeout.Enabled = True
-                            ComboBox_COMports.Enabled = True
+                            ComboBox_comport.Enabled = True
 
                             '編集タブ非表示
                             Me.TabControl1.TabPages.Remove(TabPage2)

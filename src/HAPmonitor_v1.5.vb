@@ -173,7 +173,7 @@ Partial Public Class HAPmonitor_v1
             ComboBox_Parity.Enabled = True
             ComboBox_StopBits.Enabled = True
             NumericUpDown_ReadTimeout.Enabled = True
-            ComboBox_COMports.Enabled = True
+            ComboBox_comport.Enabled = True
             Timer_getTemp.Enabled = False
             Timer_geterr.Enabled = False
 
@@ -200,7 +200,7 @@ Partial Public Class HAPmonitor_v1
             ComboBox_Parity.Enabled = True
             ComboBox_StopBits.Enabled = True
             NumericUpDown_ReadTimeout.Enabled = True
-            ComboBox_COMports.Enabled = True
+            ComboBox_comport.Enabled = True
             Timer_getTemp.Enabled = False
             Timer_geterr.Enabled = False
 

@@ -1,0 +1,37 @@
+Public Class ConnectTests
+
+    Private Shared Function Pages(f As HAPmonitor_v2.HAPmonitor_v1) As String()
+        Return f.TabControl1.TabPages.Cast(Of TabPage).Select(Function(p) p.Name).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub Job4_ConnectShowsPagesLocksSettingsFillsGrids_DisconnectRestores()
+        Using app = Program.Connected()
+            Assert.Contains("接続しました。", app.Messages)
+            Assert.Equal({"TabPage1", "TabPage2", "TabPage3", "TabPage7", "TabPage4", "TabPage9", "TabPage6"}, app.Read(AddressOf Pages))
+            Assert.False(app.Read(Function(f) f.ComboBox_BaudRate.Enabled Or f.NumericUpDown_slaveAdr.Enabled Or f.ComboBox_comport.Enabled))
+            Assert.True(app.Read(Function(f) f.Timer_getTemp.Enabled))
+            Assert.Equal("SV", app.Read(Function(f) f.DataGridView_opdisp.Rows(0).Cells(1).Value))
+            Assert.NotNull(app.Read(Function(f) f.DataGridView_SET1.Rows(0).Cells(0).Value))
+
+            app.Do(Sub(f) f.Button_COMconnect.PerformClick())
+            Assert.Equal({"TabPage1"}, app.Read(AddressOf Pages))
+            Assert.True(app.Read(Function(f) f.ComboBox_comport.Enabled And Not f.SerialPort1.IsOpen))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job4_PortWithoutComInItsNameIsNotOpened()
+        Using app As New Program()
+            app.Do(Sub(f)
+                       f.ComboBox_comport.Items.Add("/dev/ttyS9")
+                       f.ComboBox_comport.SelectedItem = "/dev/ttyS9"
+                       f.Button_COMconnect.PerformClick()
+                   End Sub)
+            Assert.False(app.Read(Function(f) f.SerialPort1.IsOpen))
+            Assert.Equal({"TabPage1"}, app.Read(AddressOf Pages))
+            Assert.Equal("接続", app.Read(Function(f) f.Button_COMconnect.Text))
+        End Using
+    End Sub
+
+End Class
