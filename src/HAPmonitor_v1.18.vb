@@ -7,7 +7,7 @@ Partial Public Class HAPmonitor_v1
     Friend WithEvents DataGridView_STP2 As DataGridView
 
     '-------- ﾃﾞｰﾀ受信情報取得 (COMﾎﾟｰﾄ開通中)
-    Private Sub Button_read_STP2_Click(sender As Object, e As EventArgs)
+    Private Sub Button_read_STP2_Click(sender As Object, e As EventArgs) Handles Button_read_STP2.Click
         ' Reads the second settings page into column 3 of the grid, one row per register, only
         ' while the port is open. Otherwise nothing is read and the timer is left as it is.
         If SerialPort1.IsOpen = True Then

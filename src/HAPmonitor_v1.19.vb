@@ -13,7 +13,7 @@ Partial Public Class HAPmonitor_v1
     ''' non-numeric input is skipped without a message. A value out of range is not sent, so the
     ''' controller keeps its earlier setting for that row.
     ''' </summary>
-    Private Sub Button_write_STP2_Click(sender As Object, e As EventArgs)
+    Private Sub Button_write_STP2_Click(sender As Object, e As EventArgs) Handles Button_write_STP2.Click
 
         If SerialPort1.IsOpen = True Then
             ' Stops the temperature poll before any write. No path through this handler turns it

@@ -4,7 +4,7 @@ Partial Public Class HAPmonitor_v1
     Friend WithEvents DataGridView_STP3 As System.Windows.Forms.DataGridView
 
     '手動取込　ボタンが押された場合、制御機器からデータを取り込み
-    Private Sub Button_read_STP3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_read_STP3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_read_STP3.Click
 
         'USB通信ポートが接続された場合　の処理　↓↓↓
         If SerialPort1.IsOpen Then

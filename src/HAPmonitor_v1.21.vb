@@ -13,7 +13,7 @@ Partial Public Class HAPmonitor_v1
     '
     '　Comment         : ステップ3書込みボタン処理
     '---------------------------------------------------------------------------------------
-    Private Sub Button_write_STP3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_write_STP3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_write_STP3.Click
         ' Runs only while SerialPort1 is open. Rows 0 to 23 of DataGridView_STP3 are handled in
         ' order, one register each. Column 4 holds the entry and column 3 shows the result. A
         ' blank or non-numeric entry writes nothing and shows no message. An out-of-range number

@@ -7,7 +7,7 @@ Partial Public Class HAPmonitor_v1
     ''' Fills column 3 of rows 0–23 from 24 registers, 1500 to 152E in hex, two apart. The row is
     ''' (address − &amp;H1500) / 2; for example 151C gives &amp;H1C = 28, and 28 / 2 = row 14.
     ''' </summary>
-    Private Sub Button_read_STP4_Click(sender As Object, e As EventArgs)
+    Private Sub Button_read_STP4_Click(sender As Object, e As EventArgs) Handles Button_read_STP4.Click
         If SerialPort1.IsOpen() Then
             ' Stops Timer_getTemp before the reads start. Nothing in this handler turns it back
             ' on.

@@ -11,7 +11,7 @@ Partial Public Class HAPmonitor_v1
     ''' Several message boxes can appear in one click. The step 4 registers used here run from
     ''' 1500 to 152E in steps of two.
     ''' </summary>
-    Private Sub Button_write_STP4_Click(sender As Object, e As EventArgs)
+    Private Sub Button_write_STP4_Click(sender As Object, e As EventArgs) Handles Button_write_STP4.Click
 
         ' Nothing is read or written unless the port is open; otherwise only the message at
         ' the end is shown.

@@ -13,7 +13,7 @@ Partial Public Class HAPmonitor_v1
     ''' 2n, so row 13 comes from &amp;H161A and row 23 from &amp;H162E. The grid needs at least 24
     ''' rows and 4 columns, or the indexing throws.
     ''' </summary>
-    Private Sub Button_read_STP5_Click(sender As Object, e As EventArgs)
+    Private Sub Button_read_STP5_Click(sender As Object, e As EventArgs) Handles Button_read_STP5.Click
         ' With the port closed, no reads are made and the grid is left as it was.
         If SerialPort1.IsOpen = True Then
 

@@ -13,7 +13,7 @@ Partial Public Class HAPmonitor_v1
     ''' SV) are written only while getPV("500A") returns 0. Row 3 onward is written in any run
     ''' state.
     ''' </summary>
-    Private Sub Button_write_STP5_Click(sender As Object, e As EventArgs)
+    Private Sub Button_write_STP5_Click(sender As Object, e As EventArgs) Handles Button_write_STP5.Click
 
         ' With the port closed, no register is read or written and the grid is left untouched.
         If SerialPort1.IsOpen Then

@@ -13,7 +13,7 @@ Partial Public Class HAPmonitor_v1
     ''' Row n reads 0x1700 + 2n, so row 5 reads 0x170A. A new row has to keep that step or the later
     ''' rows will point at the wrong address.
     ''' </summary>
-    Private Sub Button_read_STP6_Click(sender As Object, e As EventArgs)
+    Private Sub Button_read_STP6_Click(sender As Object, e As EventArgs) Handles Button_read_STP6.Click
         If SerialPort1.IsOpen Then
             ' Polling is stopped before the reads begin and is not restarted anywhere in this
             ' method.

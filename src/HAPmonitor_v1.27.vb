@@ -13,7 +13,7 @@ Partial Public Class HAPmonitor_v1
     ''' rejected row never undoes rows already written above it. Every row with a valid entry is
     ''' sent again on each click, even if it is unchanged.
     ''' </summary>
-    Private Sub Button_write_STP6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_write_STP6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_write_STP6.Click
 
         ' Nothing is read from or written to the controller unless the port is already open. A
         ' closed port only produces the message at the end.

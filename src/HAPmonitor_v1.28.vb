@@ -10,7 +10,7 @@ Partial Public Class HAPmonitor_v1
 
 #Region "Work-Code"
     'STP型温度調節計動作設定取得ボタン
-    Private Sub Button_read_STP7_Click(sender As Object, e As EventArgs)
+    Private Sub Button_read_STP7_Click(sender As Object, e As EventArgs) Handles Button_read_STP7.Click
         ' Registers are read only when the port is open. Otherwise the grid is left untouched and
         ' only the warning is shown.
         If (SerialPort1.IsOpen() = True) Then

@@ -1,7 +1,7 @@
 Partial Public Class HAPmonitor_v1
     Inherits Form
 
-    Private Sub Button_write_STP7_Click(sender As Object, e As EventArgs)
+    Private Sub Button_write_STP7_Click(sender As Object, e As EventArgs) Handles Button_write_STP7.Click
         ' Every read and write below needs the open port. When the port is closed, only the "USB
         ' port not connected" message appears and nothing is sent.
         If SerialPort1.IsOpen = True Then

@@ -152,7 +152,7 @@ Partial Public Class HAPmonitor_v1
     ''' Help for step 2. Rows 0 to 23 match the step 1 handler with only the step number changed, so
     ''' an edit to one belongs in both.
     ''' </summary>
-    Private Sub DataGridView_STP2_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView_STP2_CellEnter(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_STP2.CellEnter
 
         Dim row As Integer = e.RowIndex '現在のセルの行
 

@@ -6,7 +6,7 @@ Partial Public Class HAPmonitor_v1
     ''' it runs only when attached to a grid's CellEnter event with AddHandler. RowIndex alone picks
     ''' the text, so the step 3 grid's rows must stay in the same order as the Case numbers here.
     ''' </summary>
-    Private Sub DataGridView_STP3_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView_STP3_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_STP3.CellEnter
 
         ' CellEnter fires for every cell entered, so moving across the columns of one row rewrites
         ' the same text. A row index outside 0 to 23 matches no Case, and there is no Case Else,
@@ -236,7 +236,7 @@ Partial Public Class HAPmonitor_v1
     ''' so any change to a row's text must be repeated in all three, or the grids will show
     ''' different help for the same setting.
     ''' </summary>
-    Private Sub DataGridView_STP4_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView_STP4_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_STP4.CellEnter
 
         ' As in the step 3 handler, a row index outside 0 to 23 leaves the pane showing the
         ' previous help.
@@ -426,7 +426,7 @@ Partial Public Class HAPmonitor_v1
     ''' Shows the step 5 help. Its row layout must match the step 3 and step 4 handlers, since each
     ''' grid uses the same row numbers for the same settings.
     ''' </summary>
-    Private Sub DataGridView_STP5_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub DataGridView_STP5_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_STP5.CellEnter
 
         ' Rows outside 0 to 23 match no Case, so the pane keeps the last help shown.
         Select Case e.RowIndex

@@ -11,7 +11,7 @@ Partial Public Class HAPmonitor_v1
 #Region "設定一覧表示"
 
     '-----ステップ6-----
-    Private Sub DataGridView_STP6_CellEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridView_STP6_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView_STP6.CellEnter
 
         Dim row As Int32 = e.RowIndex
         ' Shows the help text for the step-6 setting under the entered cell. CellEnter fires for
@@ -86,7 +86,7 @@ Partial Public Class HAPmonitor_v1
     End Sub
 
     '-----ステップ7-----
-    Private Sub DataGridView_STP7_CellEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub DataGridView_STP7_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView_STP7.CellEnter
 
         Dim row As Int32 = e.RowIndex
         ' Same row order as step 6: rows 4 to 13 are sensor 1, rows 14 to 23 are sensor 2, and

@@ -407,6 +407,7 @@ Partial Public Class HAPmonitor_v1
 
     Private Sub Label_EMS_on_DoubleClick(sender As Object, e As EventArgs) Handles Label_EMS_on.DoubleClick
         Button_EMS.Visible = True
+        Button_re.Visible = True
     End Sub
 
     Private Sub Label_EMS_off_DoubleClick(sender As Object, e As EventArgs) Handles Label_EMS_off.DoubleClick
@@ -571,7 +572,7 @@ Partial Public Class HAPmonitor_v1
     ''' Text that matches none of these leaves Timer_log.Interval unchanged. For example, "30s"
     ''' gives 30000 ms and "5m" gives 300000 ms.
     ''' </summary>
-    Private Sub ComboBox_interval_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox_interval_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox_interval.SelectedIndexChanged
         'データ取得インターバル
 
         If ComboBox_interval.Text = "1s" Then
