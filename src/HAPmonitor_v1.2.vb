@@ -5,7 +5,7 @@ Partial Public Class HAPmonitor_v1
     ''' Connect/disconnect toggle. On connect it opens SerialPort1 with the chosen line settings,
     ''' starts the polling timers, shows the settings tabs and refills every settings and program
     ''' grid. This fill runs on every successful connect, not once at load. On disconnect it stops
-    ''' all three timers, closes the port, unlocks the line settings and hides the tabs.
+    ''' the polling and logging timers, closes the port, unlocks the line settings and hides the tabs.
     ''' </summary>
     Private Sub Button_COMconnect_Click_1(sender As Object, e As EventArgs) Handles Button_COMconnect.Click
         ' The button caption holds the connection state. "接続" means closed; any other caption
@@ -143,6 +143,7 @@ Partial Public Class HAPmonitor_v1
             ' disconnect ends it whatever started it.
             Timer_getTemp_prog.Enabled = False
             Timer_geterr.Enabled = False
+            Timer_log.Enabled = False
 
             ' This branch is reached only after a successful open, because the caption changes
             ' only in that case.
@@ -159,9 +160,6 @@ Partial Public Class HAPmonitor_v1
             NumericUpDown_ReadTimeout.Enabled = True
             ComboBox_comport.Enabled = True
 
-
-            ' TabPage6 is removed here, but the connect path does not insert it, so this method
-            ' never shows it again after a disconnect.
             TabControl1.TabPages.Remove(TabPage2)
             TabControl1.TabPages.Remove(TabPage3)
             TabControl1.TabPages.Remove(TabPage7)
@@ -192,14 +190,15 @@ Partial Public Class HAPmonitor_v1
             ' box is dismissed.
             Timer_geterr.Enabled = True
 
-            ' Pages go back at fixed indexes 1 to 5, so one page must still sit at index 0, and
+            ' Pages go back at fixed indexes 1 to 6, so one page must still sit at index 0, and
             ' each insert relies on the one before it. The resulting tab order is TabPage2,
-            ' TabPage3, TabPage7, TabPage4, TabPage9. TabPage6 is not inserted.
+            ' TabPage3, TabPage7, TabPage4, TabPage9, TabPage6.
             TabControl1.TabPages.Insert(1, TabPage2)
             TabControl1.TabPages.Insert(2, TabPage3)
             TabControl1.TabPages.Insert(3, TabPage7)
             TabControl1.TabPages.Insert(4, TabPage4)
             TabControl1.TabPages.Insert(5, TabPage9)
+            TabControl1.TabPages.Insert(6, TabPage6)
 
             '#運転モード・プログラム設定確認⇒DataGridViewセル内容書き込み
             '##運転モード設定##

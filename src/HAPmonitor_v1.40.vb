@@ -468,10 +468,16 @@ Partial Public Class HAPmonitor_v1
     End Sub
 
     ''' <summary>
-    ''' Each tick reads four values in a fixed order, so one tick adds one entry to each of these
-    ''' four lists.
+    ''' Each tick stamps the sample and reads four values in a fixed order, so one tick adds one
+    ''' entry to each of the six lists.
     ''' </summary>
     Private Sub Timer_log_Tick(sender As Object, e As EventArgs) Handles Timer_log.Tick
+
+        '日付・経過時間
+        data_yyyymmdd.Add(Now)
+        time_elapsed = (data_yyyymmdd.Last() - start_time).TotalSeconds
+        data_time.Add(time_elapsed)
+        Label_time_elapsed.Text = time_elapsed & " s"
 
         '温度測定
         Dim num As Single
@@ -519,7 +525,7 @@ Partial Public Class HAPmonitor_v1
         ' Every list is read at the same index up to data_time.Count, so each list must hold at
         ' least that many entries or the indexing throws ArgumentOutOfRangeException.
         For index As Integer = 0 To data_time.Count - 1
-            csvStr = csvStr + Format(data_yyyymmdd(index), "yyyy.MM.dd HH:mm:ss") + "," + Convert.ToString(data_time(index)) + "," + Convert.ToString(data_temp(index)) + "," + Convert.ToString(data_ALPV(index)) + "," + Convert.ToString(data_MV(index)) + "," + Convert.ToString(data_opMode(index)) + "," + Convert.ToString(err(index)) + Environment.NewLine
+            csvStr = csvStr + Format(data_yyyymmdd(index), "yyyy.MM.dd HH:mm:ss") + "," + Convert.ToString(data_time(index)) + "," + Convert.ToString(data_temp(index)) + "," + Convert.ToString(data_ALPV(index)) + "," + Convert.ToString(data_MV(index)) + "," + Convert.ToString(data_opMode(index)) + "," + err + Environment.NewLine
         Next
 
         Dim dialog As New SaveFileDialog()
@@ -542,6 +548,7 @@ Partial Public Class HAPmonitor_v1
                 data_temp.Clear()
                 data_ALPV.Clear()
                 data_MV.Clear()
+                data_opMode.Clear()
                 data_time.Clear()
                 data_yyyymmdd.Clear()
 
@@ -550,12 +557,14 @@ Partial Public Class HAPmonitor_v1
                 'タイマー
                 record = True
                 recording = True
+                Timer_log.Enabled = True
 
                 Button_start_log.Text = "記録停止"
 
             ElseIf recording = True Then
                 record = False
                 recording = False
+                Timer_log.Enabled = False
                 Button_start_log.Text = "記録開始"
 
             Else

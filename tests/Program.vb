@@ -23,6 +23,8 @@ Public Class Program
     Private ReadOnly messageList As New List(Of String)
     Private ReadOnly answers As New Queue(Of DialogResult)
     Private ReadOnly uiThread As Thread
+    ''' <summary>The path that the next file dialog is answered with.</summary>
+    Public SaveAs As String
 
     ''' <summary>Starts the form on its UI thread and waits until the splash has gone.</summary>
     Public Sub New()
@@ -85,6 +87,12 @@ Public Class Program
 
     Private Sub AnswerMessageBox(sender As Object, e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If open.GetType().Name = "DialogForm" AndAlso open.Visible AndAlso SaveAs IsNot Nothing Then
+                Dim dialog As Object = open.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open)
+                CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), ComboBox).Text = SaveAs
+                SaveAs = Nothing
+                CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog), Button).PerformClick()
+            End If
             If open.GetType().Name <> "MessageBoxForm" OrElse Not open.Visible Then Continue For
             Dim text As FieldInfo = open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
             SyncLock messageList
