@@ -59,10 +59,10 @@ Partial Public Class HAPmonitor_v1
             ' Display flag pattern, used again on every row: "OFF：非表示" sends 0 and "ON：表示" sends
             ' 1. Any other cell text skips the flag.
             If DataGridView_SET3.Rows(0).Cells(6).Value = "OFF：非表示" Then
-                setSV("3402", "0")
+                setSV("3302", "0")
                 DataGridView_SET3.Rows(0).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(0).Cells(6).Value = "ON：表示" Then
-                setSV("3402", "1")
+                setSV("3302", "1")
                 DataGridView_SET3.Rows(0).Cells(5).Value = "ON：表示"
             End If
 
@@ -221,10 +221,10 @@ Partial Public Class HAPmonitor_v1
             End If
 
             If DataGridView_SET3.Rows(1).Cells(6).Value = "OFF：非表示" Then
-                setSV("3404", "0")
+                setSV("3304", "0")
                 DataGridView_SET3.Rows(1).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(1).Cells(6).Value = "ON：表示" Then
-                setSV("3404", "1")
+                setSV("3304", "1")
                 DataGridView_SET3.Rows(1).Cells(5).Value = "ON：表示"
             End If
 
@@ -240,19 +240,17 @@ Partial Public Class HAPmonitor_v1
                 CV = Math.Truncate(DataGridView_SET3.Rows(2).Cells(4).Value * 10) / 10
                 If min_A2HY <= CV And CV <= max_A2HY Then
                     setSV("0304", CV * 10)
-                    ' This row displays the result of getPV, whereas the other numeric rows
-                    ' display getPVdecimal.
-                    DataGridView_SET3.Rows(2).Cells(3).Value = getPV("0304")
+                    DataGridView_SET3.Rows(2).Cells(3).Value = getPVdecimal("0304")
                 Else
                     MsgBox("［A2HY］設定範囲外です。正しい値を入力してください。")
                 End If
                 ' This row's display flag sits inside the numeric check, so a blank or non-numeric
-                ' hysteresis value also skips writing 3406.
+                ' hysteresis value also skips writing 3306.
                 If DataGridView_SET3.Rows(2).Cells(6).Value = "OFF：非表示" Then
-                    setSV("3406", "0")
+                    setSV("3306", "0")
                     DataGridView_SET3.Rows(2).Cells(5).Value = "OFF：非表示"
                 ElseIf DataGridView_SET3.Rows(2).Cells(6).Value = "ON：表示" Then
-                    setSV("3406", "1")
+                    setSV("3306", "1")
                     DataGridView_SET3.Rows(2).Cells(5).Value = "ON：表示"
                 End If
             End If
@@ -268,10 +266,10 @@ Partial Public Class HAPmonitor_v1
             End If
 
             If DataGridView_SET3.Rows(3).Cells(6).Value = "OFF：非表示" Then
-                setSV("3408", "0")
+                setSV("3308", "0")
                 DataGridView_SET3.Rows(3).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(3).Cells(6).Value = "ON：表示" Then
-                setSV("3408", "1")
+                setSV("3308", "1")
                 DataGridView_SET3.Rows(3).Cells(5).Value = "ON：表示"
             End If
 
@@ -286,10 +284,10 @@ Partial Public Class HAPmonitor_v1
             End If
 
             If DataGridView_SET3.Rows(4).Cells(6).Value = "OFF：非表示" Then
-                setSV("340A", "0")
+                setSV("330A", "0")
                 DataGridView_SET3.Rows(4).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(4).Cells(6).Value = "ON：表示" Then
-                setSV("340A", "1")
+                setSV("330A", "1")
                 DataGridView_SET3.Rows(4).Cells(5).Value = "ON：表示"
             End If
 
@@ -304,10 +302,10 @@ Partial Public Class HAPmonitor_v1
             End If
 
             If DataGridView_SET3.Rows(5).Cells(6).Value = "OFF：非表示" Then
-                setSV("340C", "0")
+                setSV("330C", "0")
                 DataGridView_SET3.Rows(5).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(5).Cells(6).Value = "ON：表示" Then
-                setSV("340C", "1")
+                setSV("330C", "1")
                 DataGridView_SET3.Rows(5).Cells(5).Value = "ON：表示"
             End If
 
@@ -331,10 +329,10 @@ Partial Public Class HAPmonitor_v1
             End If
 
             If DataGridView_SET3.Rows(6).Cells(6).Value = "OFF：非表示" Then
-                setSV("340E", "0")
+                setSV("330E", "0")
                 DataGridView_SET3.Rows(6).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(6).Cells(6).Value = "ON：表示" Then
-                setSV("340E", "1")
+                setSV("330E", "1")
                 DataGridView_SET3.Rows(6).Cells(5).Value = "ON：表示"
             End If
 
@@ -416,10 +414,10 @@ Partial Public Class HAPmonitor_v1
             End If
 
             If DataGridView_SET3.Rows(7).Cells(6).Value = "OFF：非表示" Then
-                setSV("3410", "0")
+                setSV("3310", "0")
                 DataGridView_SET3.Rows(7).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(7).Cells(6).Value = "ON：表示" Then
-                setSV("3410", "1")
+                setSV("3310", "1")
                 DataGridView_SET3.Rows(7).Cells(5).Value = "ON：表示"
             End If
 
@@ -498,10 +496,10 @@ Partial Public Class HAPmonitor_v1
             End If
 
             If DataGridView_SET3.Rows(8).Cells(6).Value = "OFF：非表示" Then
-                setSV("3412", "0")
+                setSV("3312", "0")
                 DataGridView_SET3.Rows(8).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET3.Rows(8).Cells(6).Value = "ON：表示" Then
-                setSV("3412", "1")
+                setSV("3312", "1")
                 DataGridView_SET3.Rows(8).Cells(5).Value = "ON：表示"
             End If
 
@@ -522,12 +520,12 @@ Partial Public Class HAPmonitor_v1
                 Else
                     MsgBox("［T2HY］設定範囲外です。正しい値を入力してください。")
                 End If
-                ' As with A2HY, flag 3414 is sent only when the hysteresis cell holds a number.
+                ' As with A2HY, flag 3314 is sent only when the hysteresis cell holds a number.
                 If DataGridView_SET3.Rows(9).Cells(6).Value = "OFF：非表示" Then
-                    setSV("3414", "0")
+                    setSV("3314", "0")
                     DataGridView_SET3.Rows(9).Cells(5).Value = "OFF：非表示"
                 ElseIf DataGridView_SET3.Rows(9).Cells(6).Value = "ON：表示" Then
-                    setSV("3414", "1")
+                    setSV("3314", "1")
                     DataGridView_SET3.Rows(9).Cells(5).Value = "ON：表示"
                 End If
             End If

@@ -121,9 +121,9 @@ Partial Public Class HAPmonitor_v1
             If IsNumeric(DataGridView_STP7.Rows(3).Cells(4).Value) = True Then
                 STP7_TCMP1 = Math.Truncate(DataGridView_STP7.Rows(3).Cells(4).Value * 1) / 1
                 If getPV("040A") <= STP7_TCMP1 And STP7_TCMP1 <= getPV("040C") Then
-                    ' The value is sent multiplied by ten, so 35 is sent as 350. The value shown
-                    ' in column 3 comes from 1806 through getPV.
-                    SetSV("1806", STP7_TCMP1 * 10)
+                    ' The value is sent as typed, in whole Hz. The value shown in column 3 comes
+                    ' from 1806 through getPV.
+                    SetSV("1806", STP7_TCMP1)
                     DataGridView_STP7.Rows(3).Cells(3).Value = getPV("1806")
                 Else
                     If DataGridView_STP7.Rows(3).Cells(4).Value = "" Then

@@ -45,7 +45,7 @@ Partial Public Class HAPmonitor_v1
             ElseIf getPV("1006") = "1" Then
                 DataGridView_SETP.Rows(3).Cells(3).Value = "on：ウエイト機能あり"
             End If
-            DataGridView_SETP.Rows(4).Cells(3).Value = getPVdecimal("1006")     'ウエイト時間
+            DataGridView_SETP.Rows(4).Cells(3).Value = getPVdecimal("1008")     'ウエイト時間
             DataGridView_SETP.Rows(5).Cells(3).Value = getPV("100A")            '現在のステップ番号
 
             '要求

@@ -121,7 +121,7 @@ Partial Public Class HAPmonitor_v1
         ElseIf (y = 3) Then
             RichTextBox1.Text = "名称：温度調節異常2 自己保持設定（A2oP）" + vbCrLf + "温度調節異常2 が発生し、その後異常状態を解除する条件になった場合に、異常を保持するか、解除するかを設定します。" + vbCrLf + "on：自己保持あり、off：自己保持なし" + vbCrLf + "設定範囲：on/off" + vbCrLf + "初期値：on：自己保持あり" + vbCrLf + "ブラインド設定（初期値）：表示"
         ElseIf (y = 4) Then
-            RichTextBox1.Text = "名称：温度調節異常2 警報設定（AL2L）" + vbCrLf + "温度調節異常2 が発生した場合に、異常ランプ点灯＋エラーコード（Err1）の表示を行うかどうかの設定をします。" + vbCrLf + "on：異常表示する、off：異常表示しない" + vbCrLf + "設定範囲：on/off" + vbCrLf + "初期値：on：異常表示する" + vbCrLf + "ブラインド設定（初期値）：表示"
+            RichTextBox1.Text = "名称：温度調節異常2 警報設定（AL2L）" + vbCrLf + "温度調節異常2 が発生した場合に、異常ランプ点灯＋エラーコード（Err2）の表示を行うかどうかの設定をします。" + vbCrLf + "on：異常表示する、off：異常表示しない" + vbCrLf + "設定範囲：on/off" + vbCrLf + "初期値：on：異常表示する" + vbCrLf + "ブラインド設定（初期値）：表示"
         ElseIf (y = 5) Then
             RichTextBox1.Text = "名称：温度調節異常2 温度調節異常出力設定（AL2S）" + vbCrLf + "温度調節異常2が発生した場合に、外部制御端子台の［⑭⑰温度調節異常出力］を出力するか、しないかの設定をします。" + vbCrLf + "on：出力する、off：出力しない" + vbCrLf + "設定範囲：on/off" + vbCrLf + "初期値：on：出力する" + vbCrLf + "ブラインド設定（初期値）：非表示"
         ElseIf (y = 6) Then
@@ -155,7 +155,7 @@ Partial Public Class HAPmonitor_v1
         ElseIf (y = 6) Then
             RichTextBox1.Text = "名称：周波数スケール上限（Fr-H）" + vbCrLf + "送風機運転周波数設定範囲の上限値を設定します" + vbCrLf + "設定範囲：Fr−L～ 60" + vbCrLf + "初期値：60" + vbCrLf + "ブラインド設定（初期値）：非表示" + vbCrLf + "単位：Hz"
         ElseIf (y = 7) Then
-            RichTextBox1.Text = "名称：周波数位置設定（dP）" + vbCrLf + "温度表示の小数点位置を設定します。" + vbCrLf + "0：小数点以下表示なし、1：小数点以下1 桁表示" + vbCrLf + "設定範囲：0 ～ 1" + vbCrLf + "初期値：0" + vbCrLf + "ブラインド設定（初期値）：非表示"
+            RichTextBox1.Text = "名称：小数点位置設定（dP）" + vbCrLf + "温度表示の小数点位置を設定します。" + vbCrLf + "0：小数点以下表示なし、1：小数点以下1 桁表示" + vbCrLf + "設定範囲：0 ～ 1" + vbCrLf + "初期値：0" + vbCrLf + "ブラインド設定（初期値）：非表示"
 
         End If
     End Sub

@@ -638,7 +638,11 @@ Partial Public Class HAPmonitor_v1
             ElseIf getPV("350E") = "1" Then
                 DataGridView_SET5.Rows.Item(6).Cells(5).Value = "ON：表示"
             End If
-            DataGridView_SET5.Rows.Item(7).Cells(3).Value = getPVdecimal("050E") ''自己診断機能の検出時間
+            If getPV("0500") = "0" Then
+                DataGridView_SET5.Rows.Item(7).Cells(3).Value = getPVdecimal("0002") ''自己診断機能の検出時間
+            ElseIf getPV("0500") = "1" Then
+                DataGridView_SET5.Rows.Item(7).Cells(3).Value = getPVdecimal("050E")
+            End If
             If getPV("3510") = "0" Then
                 DataGridView_SET5.Rows.Item(7).Cells(5).Value = "OFF：非表示"
             ElseIf getPV("3510") = "1" Then

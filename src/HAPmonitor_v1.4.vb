@@ -292,7 +292,7 @@ Partial Public Class HAPmonitor_v1
             ComboBox_StopBits.Enabled = True
             NumericUpDown_ReadTimeout.Enabled = True
             ComboBox_comport.Enabled = True
-            Timer_getTemp.Enabled = False
+            Timer_getTemp_prog.Enabled = False
             Timer_geterr.Enabled = False
 
             ' Any exception from the message box is swallowed so that the tab pages below are

@@ -126,7 +126,7 @@ Partial Public Class HAPmonitor_v1
                     Timer_geterr.Enabled = False
                 End If
             End If
-            If Mid(errcode2_bin, 8, 1) = "0" Then
+            If Mid(errcode2_bin, 7, 2) = "00" Then
                 Label_er_an2.Visible = False
             End If
 
@@ -141,7 +141,7 @@ Partial Public Class HAPmonitor_v1
                     Timer_geterr.Enabled = False
                 End If
             End If
-            If Mid(errcode2_bin, 7, 1) = "0" Then
+            If Mid(errcode2_bin, 7, 2) = "00" Then
                 Label_er_an2.Visible = False
             End If
 
@@ -265,7 +265,7 @@ Partial Public Class HAPmonitor_v1
         ' Fixed read of two registers at 0010. For slave 1: 1+3+2+0x10 = 22, and 256 - 22 = 234 =
         ' "ea".
         Sum3 = var3 + &H3 + &H2 + &H10
-        Sum4 = 256 - (Sum3 And &HFF)
+        Sum4 = (256 - (Sum3 And &HFF)) And &HFF
         ' Unlike getPV, this string is returned without ToUpper, so the check digits may be
         ' lowercase.
         sndHead = ":" & slave_id_hex.PadLeft(2, "0") & "0300100002" & Convert.ToString(Sum4, 16).PadLeft(2, "0") & vbCrLf
@@ -289,10 +289,10 @@ Partial Public Class HAPmonitor_v1
                 var1 = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
                 Dim slave_id_hex As String = Hex(NumericUpDown_slaveAdr.Text)          'to convert DEC to HEX
 
-                ' The check byte is 256 minus the low byte of the sum of all frame bytes. The
+                ' The check byte is the low byte of 256 minus the low byte of the sum of the frame bytes. The
                 ' count high byte 00 adds nothing, so it is left out of the sum.
                 Sum1 = var1 + &H3 + Convert.ToInt32(Mid(a, 1, 2), 16) + Convert.ToInt32(Mid(a, 3, 2), 16) + &H2
-                Sum2 = 256 - (Sum1 And &HFF)
+                Sum2 = (256 - (Sum1 And &HFF)) And &HFF
                 ' Example: slave 1 and a = "5010" give ":0103501000029A" plus CRLF, since
                 ' 01+03+50+10+00+02 = 0x66 and 0x100 - 0x66 = 0x9A.
                 Dim sndHead As String = ":" & slave_id_hex.PadLeft(2, "0") & "03" & a & "0002" & Convert.ToString(Sum2, 16).PadLeft(2, "0") & vbCrLf
@@ -340,7 +340,7 @@ Partial Public Class HAPmonitor_v1
                 Dim slave_id_hex As String = Hex(NumericUpDown_slaveAdr.Text)          'to convert DEC to HEX
 
                 Sum1 = var1 + &H3 + Convert.ToInt32(Mid(a, 1, 2), 16) + Convert.ToInt32(Mid(a, 3, 2), 16) + &H2
-                Sum2 = 256 - (Sum1 And &HFF)
+                Sum2 = (256 - (Sum1 And &HFF)) And &HFF
                 Dim sndHead As String = ":" & slave_id_hex.PadLeft(2, "0") & "03" & a & "0002" & Convert.ToString(Sum2, 16).PadLeft(2, "0") & vbCrLf
 
                 SerialPort1.Write(sndHead.ToUpper())
@@ -392,7 +392,7 @@ Partial Public Class HAPmonitor_v1
                 ' Example: slave 1, a = "5000", b = "1": 01+10+50+00+02+04+00+00+00+01 = 0x68, and
                 ' 256 - 0x68 = 0x98.
                 Sum10 = var10 + &H10 + Convert.ToInt32(Mid(a, 1, 2), 16) + Convert.ToInt32(Mid(a, 3, 2), 16) + &H2 + &H4 + Convert.ToInt32(Mid(wsv_converted, 1, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 3, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 5, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 7, 2), 16)
-                Sum11 = 256 - (Sum10 And &HFF)
+                Sum11 = (256 - (Sum10 And &HFF)) And &HFF
                 ' The data is sent low word first, the same word order getPV reads back. The frame
                 ' for the example above is ":011050000002040001000098".
                 Dim sndHead_write As String = ":" & slave_id_hex.PadLeft(2, "0") & "10" & a & "000204" & Mid(wsv_converted, 5, 2) & Mid(wsv_converted, 7, 2) & Mid(wsv_converted, 1, 2) & Mid(wsv_converted, 3, 2) & Convert.ToString(Sum11, 16).PadLeft(2, "0") & vbCrLf

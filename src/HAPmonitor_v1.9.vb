@@ -55,14 +55,14 @@ Partial Public Class HAPmonitor_v1
                 DataGridView_SET2.Rows(0).Cells(3).Value = "10：(待機シーケンス付き偏差上下限警報)"
             End If
 
-            'メニュー画面表示選択 3302：AL1
+            'メニュー画面表示選択 3202：AL1
             If DataGridView_SET2.Rows(0).Cells(6).Value = "OFF：非表示" Then
                 ' Menu display flags are sent as "0" for OFF and "1" for ON. Column 6 is the
                 ' edited choice and column 5 shows what was written.
-                SetSV("3302", "0")
+                SetSV("3202", "0")
                 DataGridView_SET2.Rows(0).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(0).Cells(6).Value = "ON：表示" Then
-                SetSV("3302", "1")
+                SetSV("3202", "1")
                 DataGridView_SET2.Rows(0).Cells(5).Value = "ON：表示"
             End If
 
@@ -231,12 +231,12 @@ Partial Public Class HAPmonitor_v1
                 End If
             End If
 
-            'メニュー画面表示選択 3304：AL1
+            'メニュー画面表示選択 3204：AL1
             If DataGridView_SET2.Rows(1).Cells(6).Value = "OFF：非表示" Then
-                SetSV("3304", "0")
+                SetSV("3204", "0")
                 DataGridView_SET2.Rows(1).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(1).Cells(6).Value = "ON：表示" Then
-                SetSV("3304", "1")
+                SetSV("3204", "1")
                 DataGridView_SET2.Rows(1).Cells(5).Value = "ON：表示"
             End If
 
@@ -257,14 +257,14 @@ Partial Public Class HAPmonitor_v1
                     MsgBox("［A1HY］設定範囲外です。正しい値を入力してください。")
                 End If
 
-                'メニュー画面表示選択 3306：A1HY
+                'メニュー画面表示選択 3206：A1HY
                 If DataGridView_SET2.Rows(2).Cells(6).Value = "OFF：非表示" Then
-                    ' This menu flag sits inside the IsNumeric block, so 3306 is written only when
+                    ' This menu flag sits inside the IsNumeric block, so 3206 is written only when
                     ' the A1HY cell holds a number.
-                    SetSV("3306", "0")
+                    SetSV("3206", "0")
                     DataGridView_SET2.Rows(2).Cells(5).Value = "OFF：非表示"
                 ElseIf DataGridView_SET2.Rows(2).Cells(6).Value = "ON：表示" Then
-                    SetSV("3306", "1")
+                    SetSV("3206", "1")
                     DataGridView_SET2.Rows(2).Cells(5).Value = "ON：表示"
                 End If
             End If
@@ -279,12 +279,12 @@ Partial Public Class HAPmonitor_v1
                 DataGridView_SET2.Rows(3).Cells(3).Value = "ON：自己保持あり"
             End If
 
-            'メニュー画面表示選択 3308：A1MD AL1
+            'メニュー画面表示選択 3208：A1MD AL1
             If DataGridView_SET2.Rows(3).Cells(6).Value = "OFF：非表示" Then
-                SetSV("3308", "0")
+                SetSV("3208", "0")
                 DataGridView_SET2.Rows(3).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(3).Cells(6).Value = "ON：表示" Then
-                SetSV("3308", "1")
+                SetSV("3208", "1")
                 DataGridView_SET2.Rows(3).Cells(5).Value = "ON：表示"
             End If
 
@@ -297,12 +297,12 @@ Partial Public Class HAPmonitor_v1
                 DataGridView_SET2.Rows(4).Cells(3).Value = "ON：警報表示する"
             End If
 
-            'メニュー画面表示選択 330A：AL1 OV/待機
+            'メニュー画面表示選択 320A：AL1 OV/待機
             If DataGridView_SET2.Rows(4).Cells(6).Value = "OFF：非表示" Then
-                SetSV("330A", "0")
+                SetSV("320A", "0")
                 DataGridView_SET2.Rows(4).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(4).Cells(6).Value = "ON：表示" Then
-                SetSV("330A", "1")
+                SetSV("320A", "1")
                 DataGridView_SET2.Rows(4).Cells(5).Value = "ON：表示"
             End If
 
@@ -315,12 +315,12 @@ Partial Public Class HAPmonitor_v1
                 DataGridView_SET2.Rows(5).Cells(3).Value = "ON：出力する"
             End If
 
-            'メニュー画面表示選択 330C：AL1 DO出力選択
+            'メニュー画面表示選択 320C：AL1 DO出力選択
             If DataGridView_SET2.Rows(5).Cells(6).Value = "OFF：非表示" Then
-                SetSV("330C", "0")
+                SetSV("320C", "0")
                 DataGridView_SET2.Rows(5).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(5).Cells(6).Value = "ON：表示" Then
-                SetSV("330C", "1")
+                SetSV("320C", "1")
                 DataGridView_SET2.Rows(5).Cells(5).Value = "ON：表示"
             End If
 
@@ -344,12 +344,12 @@ Partial Public Class HAPmonitor_v1
                 DataGridView_SET2.Rows(6).Cells(3).Value = "4：(待機シーケンス付き偏差出力)"
             End If
 
-            'メニュー画面表示選択 330E：TS1 OPメニュー表示
+            'メニュー画面表示選択 320E：TS1 OPメニュー表示
             If DataGridView_SET2.Rows(6).Cells(6).Value = "OFF：非表示" Then
-                SetSV("330E", "0")
+                SetSV("320E", "0")
                 DataGridView_SET2.Rows(6).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(6).Cells(6).Value = "ON：表示" Then
-                SetSV("330E", "1")
+                SetSV("320E", "1")
                 DataGridView_SET2.Rows(6).Cells(5).Value = "ON：表示"
             End If
 
@@ -425,12 +425,12 @@ Partial Public Class HAPmonitor_v1
                 End If
             End If
 
-            'メニュー画面表示選択 3310：TS1L TS1 DO出力低側下限警報
+            'メニュー画面表示選択 3210：TS1L TS1 DO出力低側下限警報
             If DataGridView_SET2.Rows(7).Cells(6).Value = "OFF：非表示" Then
-                SetSV("3310", "0")
+                SetSV("3210", "0")
                 DataGridView_SET2.Rows(7).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(7).Cells(6).Value = "ON：表示" Then
-                SetSV("3310", "1")
+                SetSV("3210", "1")
                 DataGridView_SET2.Rows(7).Cells(5).Value = "ON：表示"
             End If
 
@@ -508,12 +508,12 @@ Partial Public Class HAPmonitor_v1
                 End If
             End If
 
-            'メニュー画面表示選択 3312：TS1H TS1 DO出力上限警報
+            'メニュー画面表示選択 3212：TS1H TS1 DO出力上限警報
             If DataGridView_SET2.Rows(8).Cells(6).Value = "OFF：非表示" Then
-                SetSV("3312", "0")
+                SetSV("3212", "0")
                 DataGridView_SET2.Rows(8).Cells(5).Value = "OFF：非表示"
             ElseIf DataGridView_SET2.Rows(8).Cells(6).Value = "ON：表示" Then
-                SetSV("3312", "1")
+                SetSV("3212", "1")
                 DataGridView_SET2.Rows(8).Cells(5).Value = "ON：表示"
             End If
 
@@ -533,13 +533,13 @@ Partial Public Class HAPmonitor_v1
                     MsgBox("［T1HY］設定範囲外です。正しい値を入力してください。")
                 End If
 
-                'メニュー画面表示選択 3314：T1HY T1IN/DO1ヒステリシス
+                'メニュー画面表示選択 3214：T1HY T1IN/DO1ヒステリシス
                 If DataGridView_SET2.Rows(9).Cells(6).Value = "OFF：非表示" Then
-                    ' As with A1HY, 3314 is written only when the T1HY cell holds a number.
-                    SetSV("3314", "0")
+                    ' As with A1HY, 3214 is written only when the T1HY cell holds a number.
+                    SetSV("3214", "0")
                     DataGridView_SET2.Rows(9).Cells(5).Value = "OFF：非表示"
                 ElseIf DataGridView_SET2.Rows(9).Cells(6).Value = "ON：表示" Then
-                    SetSV("3314", "1")
+                    SetSV("3214", "1")
                     DataGridView_SET2.Rows(9).Cells(5).Value = "ON：表示"
                 End If
             End If

@@ -139,6 +139,31 @@ Public Class Program
         Loop
     End Sub
 
+    ''' <summary>Lets the program run on for the given seconds.</summary>
+    Public Shared Sub Pump(app As Program, seconds As Integer)
+        Thread.Sleep(seconds * 1000)
+        app.Read(Function(f) f.Visible)
+    End Sub
+
+    ''' <summary>Brings the pages that hold the control to the front, outer page first, as a user does.</summary>
+    Public Shared Sub Show(control As Control)
+        Dim pages As New List(Of TabPage)
+        Dim parent As Control = control.Parent
+        Do While parent IsNot Nothing
+            If TypeOf parent Is TabPage Then pages.Insert(0, CType(parent, TabPage))
+            parent = parent.Parent
+        Loop
+        For Each page In pages
+            CType(page.Parent, TabControl).SelectedTab = page
+        Next
+    End Sub
+
+    ''' <summary>Brings the button to the front and clicks it.</summary>
+    Public Shared Sub Press(button As Button)
+        Show(button)
+        button.PerformClick()
+    End Sub
+
     ''' <summary>Raises an event of a control through its protected On... method, as a user's action does.</summary>
     Public Shared Sub Raise(control As Object, onEvent As String, Optional args As EventArgs = Nothing)
         control.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).

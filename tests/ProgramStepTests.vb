@@ -7,9 +7,7 @@ Public Class ProgramStepTests
     End Function
 
     Private Shared Sub Press(f As HAPmonitor_v1, n As Integer, action As String)
-        f.TabControl1.SelectedTab = f.TabPage7
-        f.TabControl_parameter_prg.SelectedTab = CType(f.Controls.Find("TabPage_STP" & n, True)(0), TabPage)
-        CType(f.Controls.Find("Button_" & action & "_STP" & n, True)(0), Button).PerformClick()
+        Program.Press(CType(f.Controls.Find("Button_" & action & "_STP" & n, True)(0), Button))
     End Sub
 
     <Fact>
@@ -47,8 +45,7 @@ Public Class ProgramStepTests
     Public Sub Job15_EnteringAStep4CellShowsThatRowsHelp()
         Using app = Program.Connected()
             app.Do(Sub(f)
-                       f.TabControl1.SelectedTab = f.TabPage7
-                       f.TabControl_parameter_prg.SelectedTab = f.TabPage_STP4
+                       Program.Show(f.DataGridView_STP4)
                        f.DataGridView_STP4.CurrentCell = f.DataGridView_STP4.Rows(1).Cells(4)
                    End Sub)
             Assert.StartsWith("名称：ステップ4 運転状態設定（Con）", app.Read(Function(f) f.RichTextBox1.Text))
