@@ -15,7 +15,7 @@ Public Class Program
     Implements IDisposable
 
     ''' <summary>The serial line of the controller stand-in, as stubs/controller.sh links it.</summary>
-    Public Const Port As String = "/dev/ttyUSB_COM1"
+    Public Shared ReadOnly Port As String = If(Environment.GetEnvironmentVariable("COM_LINK"), "/dev/ttyUSB_COM1")
     Public Shared ReadOnly Root As String = FindRoot(AppDomain.CurrentDomain.BaseDirectory)
     Private Shared standIn As Process
 
@@ -61,7 +61,7 @@ Public Class Program
 
     Public Shared Sub StartController(ParamArray changes() As String)
         StopController()
-        Dim data As String = Path.Combine(Path.GetTempPath(), "hapmonitor-registers.txt")
+        Dim data As String = Path.Combine(Path.GetTempPath(), $"hapmonitor-registers-{Process.GetCurrentProcess().Id}.txt")
         File.WriteAllLines(data, File.ReadAllLines(Path.Combine(Root, "stubs/Controller/registers.txt")).Concat(changes))
         standIn = Process.Start(New ProcessStartInfo("bash", $"""{Root}/stubs/controller.sh"" ""{data}""") With {.UseShellExecute = False})
         Dim until As Date = Now.AddSeconds(10)
