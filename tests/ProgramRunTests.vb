@@ -18,4 +18,22 @@ Public Class ProgramRunTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Job13_ProgramScreenRunsBlowerHotAirAndStops()
+        Using app = Program.Connected("0544 1")
+            Dim states As New List(Of String)
+            app.Do(Sub(f) Program.Show(f.GroupBox8))
+            For Each name In {"run", "blower", "hotair", "stopAll"}
+                Dim button = name & "_prog"
+                app.Answer(DialogResult.Yes)
+                states.Add(app.Read(Function(f)
+                                        Program.Press(CType(f.Controls.Find("Button_" & button, True)(0), Button))
+                                        Return f.getPV("500A")
+                                    End Function))
+            Next
+            Assert.Equal({"3", "1", "2", "0"}, states)
+            Assert.Contains("熱風運転を停止しました。", app.Messages)
+        End Using
+    End Sub
+
 End Class
