@@ -36,4 +36,32 @@ Public Class ProgramRunTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Job14_ProgramPagesReadWriteAndReadAll()
+        ' page, row, register, value shown on read, value typed, value stored
+        Dim pages = {({"opdisp_prg", "0", "1000", "65.5", "70.2", "702"}), ({"SETP", "1", "1002", "3", "7", "7"}),
+                     ({"STP0", "0", "1100", "11", "21", "21"}), ({"STP1", "2", "1204", "60.0", "61.5", "615"}),
+                     ({"STP8", "3", "1906", "45", "50", "50"})}
+        Using app = Program.Connected(pages.Select(Function(p) p(2) & " " & Replace(p(3), ".", "")).ToArray())
+            Dim cell = Function(f As HAPmonitor_v1, p As String(), column As Integer) CType(f.Controls.Find("DataGridView_" & p(0), True)(0), DataGridView).Rows(CInt(p(1))).Cells(column)
+            Dim press = Sub(f As HAPmonitor_v1, name As String) Program.Press(CType(f.Controls.Find(name, True)(0), Button))
+            For Each p In pages
+                app.Do(Sub(f) press(f, "Button_read_" & p(0)))
+                Assert.Equal(p(3), app.Read(Function(f) cell(f, p, 3).Value))
+                app.Do(Sub(f)
+                           cell(f, p, 4).Value = p(4)
+                           press(f, "Button_write_" & p(0))
+                       End Sub)
+                Assert.Equal(p(5), app.Read(Function(f) f.getPV(p(2))))
+            Next
+            app.Do(Sub(f)
+                       For Each p In pages
+                           cell(f, p, 3).Value = ""
+                       Next
+                       press(f, "Button_read_all_prg")
+                   End Sub)
+            Assert.Equal(pages.Select(Function(p) p(4)), app.Read(Function(f) pages.Select(Function(p) CStr(cell(f, p, 3).Value)).ToArray()))
+        End Using
+    End Sub
+
 End Class
