@@ -64,4 +64,31 @@ Public Class ProgramRunTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Job16_AutoTuningSingleRangeZoneAndAll()
+        Using app = Program.Connected("0500 0", "0002 500", "0512 2000")
+            Dim confirm = Function(button As Func(Of HAPmonitor_v1, Button), register As String)
+                              app.Answer(DialogResult.Yes)
+                              Return app.Read(Function(f)
+                                                  Program.Press(button(f))
+                                                  Return f.getPV(register)
+                                              End Function)
+                          End Function
+            app.Do(Sub(f) Program.Show(f.TextBox_AT1_off))
+            Assert.Equal("50.0", app.Read(Function(f) f.TextBox_AT1_off.Text))
+            app.Do(Sub(f) f.TextBox_AT1_off.Text = "60.5")
+            Assert.Equal({"605", "1", "0"}, {confirm(Function(f) f.Button_ATSET, "0002"), confirm(Function(f) f.Button_ATON, "0510"), confirm(Function(f) f.Button_ATOFF, "0510")})
+
+            app.Do(Sub(f)
+                       f.SetSV("0500", "1")
+                       f.TabControl1.SelectedTab = f.TabPage1
+                       Program.Show(f.TextBox_AT2)
+                   End Sub)
+            Assert.Equal("200.0", app.Read(Function(f) f.TextBox_AT2.Text))
+            app.Do(Sub(f) f.TextBox_AT2.Text = "150.5")
+            Assert.Equal({"1505", "1", "0", "1", "0"}, {confirm(Function(f) f.Button_AT2SET, "0512"), confirm(Function(f) f.Button_AT2ON, "0514"), confirm(Function(f) f.Button_AT2OFF, "0514"),
+                                                        confirm(Function(f) f.Button_ATallON, "051A"), confirm(Function(f) f.Button_ATallOFF, "051A")})
+        End Using
+    End Sub
+
 End Class
