@@ -24,4 +24,27 @@ Public Class ParameterTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Job11_EachSetPageReadsFromAndWritesToItsRegisters()
+        Using app = Program.Connected("0102 45", "0212 45", "0310 900", "040A 35", "051C 75")
+            Dim results = app.Read(
+                Function(f)
+                    Dim pages As (Grid As DataGridView, Read As Button, Write As Button, ReadRow As Integer, WriteRow As Integer, Typed As String, Register As String)() =
+                        {(f.DataGridView_SET1, f.Button_read_SET1, f.Button_write_SET1, 1, 1, "90", "0102"),
+                         (f.DataGridView_SET2, f.Button_read_SET2, f.Button_write_SET2, 9, 7, "12.5", "020E"),
+                         (f.DataGridView_SET3, f.Button_read_SET3, f.Button_write_SET3, 8, 1, "30", "0302"),
+                         (f.DataGridView_SET4, f.Button_read_SET4, f.Button_write_SET4, 5, 6, "55", "040C"),
+                         (f.DataGridView_SET5, f.Button_read_SET5, f.Button_write_SET5, 10, 11, "240", "051E")}
+                    Return pages.Select(Function(p)
+                                            Program.Press(p.Read)
+                                            Dim shown = CStr(p.Grid.Rows(p.ReadRow).Cells(3).Value)
+                                            p.Grid.Rows(p.WriteRow).Cells(4).Value = p.Typed
+                                            Program.Press(p.Write)
+                                            Return shown & " " & f.getPV(p.Register)
+                                        End Function).ToArray()
+                End Function)
+            Assert.Equal({"45 90", "4.5 125", "90.0 300", "35 55", "7.5 240"}, results)
+        End Using
+    End Sub
+
 End Class
