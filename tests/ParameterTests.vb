@@ -47,4 +47,24 @@ Public Class ParameterTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Job17_HourCountersReadAndTheHeaterCounterResets()
+        Using app = Program.Connected("2000 120", "2002 80", "2004 300")
+            app.Do(Sub(f) Program.Press(f.Button_total))
+            Assert.Matches("送風機.*： 300 時間\s+熱風.*： 80 時間\s+ヒーター.*： 120 時間", app.Read(Function(f) f.RichTextBox_totaltime.Text))
+
+            app.Do(Sub(f)
+                       Program.Show(f.Label41)
+                       Program.Raise(f.Label41, "OnDoubleClick")
+                       Program.Raise(f.Label_total_rese_on, "OnDoubleClick")
+                       Program.Show(f.Button4)
+                   End Sub)
+            Assert.True(app.Read(Function(f) f.Button3.Visible And f.Button4.Visible And f.Button5.Visible))
+            app.Answer(DialogResult.Yes)
+            app.Do(Sub(f) Program.Raise(f.Button4, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+            Assert.Contains("ヒーター通電積算時間を初期化します。", app.Messages)
+            Assert.Equal({"0", "80", "300"}, app.Read(Function(f) {f.getPV("2000"), f.getPV("2002"), f.getPV("2004")}))
+        End Using
+    End Sub
+
 End Class
