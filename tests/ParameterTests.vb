@@ -67,4 +67,21 @@ Public Class ParameterTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Job18_BlindResetWritesTheDisplayFlagsAndInitialiseReloadsTheControllerAndDisconnects()
+        Using app = Program.Connected("3008 1", "3510 0")
+            Dim flags = Function(f As HAPmonitor_v2.HAPmonitor_v1) {f.getPV("3008"), f.getPV("3510"), f.getPV("310E")}
+            app.Answer(DialogResult.Yes)
+            app.Do(Sub(f) Program.Press(f.Button_blind_rese))
+            Assert.Equal({"0", "1", "1"}, app.Read(flags))
+
+            app.Answer(DialogResult.Yes)
+            app.Do(Sub(f) Program.Press(f.Button_rese))
+            Assert.Equal({"TabPage1"}, app.Read(Function(f) f.TabControl1.TabPages.Cast(Of TabPage).Select(Function(t) t.Name).ToArray()))
+            Assert.False(app.Read(Function(f) f.SerialPort1.IsOpen))
+            app.Do(Sub(f) f.Button_COMconnect.PerformClick())
+            Assert.Equal({"1", "0", "0"}, app.Read(flags))
+        End Using
+    End Sub
+
 End Class
