@@ -97,16 +97,21 @@ Public Class RunScreenTests
     End Sub
 
     <Fact>
-    Public Sub Job20_TabHelpTextAndCloseAnsweredNoKeepsTheWindow()
+    Public Sub Job20_TabHelpTextMinimiseRestoreAndCloseAnsweredNoKeepsTheWindow()
         Using app = Program.Connected()
             Dim help = app.Read(Function(f)
-                                    f.TabControl1.SelectedTab = f.TabPage3
-                                    Dim run As String = f.RichTextBox1.Text
                                     f.TabControl1.SelectedTab = f.TabPage4
-                                    Return {run, f.RichTextBox1.Text}
+                                    Dim program As String = f.RichTextBox1.Text
+                                    f.TabControl1.SelectedTab = f.TabPage3
+                                    Return {f.RichTextBox1.Text, program}
                                 End Function)
             Assert.Contains("タイマー残時間", help(0))
             Assert.Contains("繰り返し回数", help(1))
+
+            Process.Start("xdotool", "search --onlyvisible --name HAPmonitor windowminimize").WaitForExit()
+            app.WaitFor(Function(f) Not f.Timer_geterr.Enabled)
+            Process.Start("xdotool", "search --name HAPmonitor windowactivate").WaitForExit()
+            app.WaitFor(Function(f) f.Timer_geterr.Enabled And f.Timer_getTemp.Enabled)
 
             app.Answer(DialogResult.No)
             app.Do(Sub(f) f.Close())
