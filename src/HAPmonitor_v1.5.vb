@@ -289,8 +289,8 @@ Partial Public Class HAPmonitor_v1
                 var1 = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
                 Dim slave_id_hex As String = Hex(NumericUpDown_slaveAdr.Text)          'to convert DEC to HEX
 
-                ' The check byte is the low byte of 256 minus the low byte of the sum of the frame bytes. The
-                ' count high byte 00 adds nothing, so it is left out of the sum.
+                ' The check byte is the low byte of 256 minus the low byte of the sum of all frame
+                ' bytes. The count high byte 00 adds nothing, so it is left out of the sum.
                 Sum1 = var1 + &H3 + Convert.ToInt32(Mid(a, 1, 2), 16) + Convert.ToInt32(Mid(a, 3, 2), 16) + &H2
                 Sum2 = (256 - (Sum1 And &HFF)) And &HFF
                 ' Example: slave 1 and a = "5010" give ":0103501000029A" plus CRLF, since
