@@ -144,6 +144,10 @@ Partial Public Class HAPmonitor_v1
             Timer_getTemp_prog.Enabled = False
             Timer_geterr.Enabled = False
             Timer_log.Enabled = False
+            ' Recording ends as a press of 記録停止 ends it.
+            record = False
+            recording = False
+            Button_start_log.Text = "記録開始"
 
             ' This branch is reached only after a successful open, because the caption changes
             ' only in that case.

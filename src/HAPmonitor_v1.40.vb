@@ -468,8 +468,8 @@ Partial Public Class HAPmonitor_v1
     End Sub
 
     ''' <summary>
-    ''' Each tick stamps the sample and reads four values in a fixed order, so one tick adds one
-    ''' entry to each of the six lists.
+    ''' Each tick stamps the sample, reads four values in a fixed order and takes the error code
+    ''' that the error poll read last, so one tick adds one entry to each of the seven lists.
     ''' </summary>
     Private Sub Timer_log_Tick(sender As Object, e As EventArgs) Handles Timer_log.Tick
 
@@ -494,14 +494,16 @@ Partial Public Class HAPmonitor_v1
         'MV測定
         Dim mv As Single
         mv = getPV("000E")
-        ' The Int32 widens into the Decimal list without loss.
-        data_MV.Add(Convert.ToInt32(mv))
+        ' The controller gives tenths; the list keeps the percent that the screens show.
+        data_MV.Add(Convert.ToInt32(mv) / 10D)
 
         '運転状態
         Dim opMode As Single
         opMode = getPV("500A")
         data_opMode.Add(Convert.ToInt32(opMode))
 
+        'エラー
+        data_err.Add(Val(err_code))
 
     End Sub
 
@@ -511,20 +513,16 @@ Partial Public Class HAPmonitor_v1
 
         Dim errcode2 As Integer = 0
 
-        ' Convert.ToInt32 with base 10 returns 0 when err_code is Nothing and throws
-        ' FormatException on text that is not decimal digits, so saving before any error code was
-        ' read still gives a zero value.
-        errcode2 = Convert.ToInt32(err_code, 10)
-
         Dim err As String
-        ' The error code becomes a binary string of at least 8 digits. For example, 5 gives "101",
-        ' which is padded to "00000101". Values above 255 give more than 8 digits and negative
-        ' values give 32.
-        err = Convert.ToString(errcode2, 2).PadLeft(8, "0"c)
 
         ' Every list is read at the same index up to data_time.Count, so each list must hold at
         ' least that many entries or the indexing throws ArgumentOutOfRangeException.
         For index As Integer = 0 To data_time.Count - 1
+            ' Each sample's error code becomes a binary string of at least 8 digits. For example,
+            ' 5 gives "101", which is padded to "00000101". Values above 255 give more than 8
+            ' digits and negative values give 32.
+            errcode2 = data_err(index)
+            err = Convert.ToString(errcode2, 2).PadLeft(8, "0"c)
             csvStr = csvStr + Format(data_yyyymmdd(index), "yyyy.MM.dd HH:mm:ss") + "," + Convert.ToString(data_time(index)) + "," + Convert.ToString(data_temp(index)) + "," + Convert.ToString(data_ALPV(index)) + "," + Convert.ToString(data_MV(index)) + "," + Convert.ToString(data_opMode(index)) + "," + err + Environment.NewLine
         Next
 
@@ -549,6 +547,7 @@ Partial Public Class HAPmonitor_v1
                 data_ALPV.Clear()
                 data_MV.Clear()
                 data_opMode.Clear()
+                data_err.Clear()
                 data_time.Clear()
                 data_yyyymmdd.Clear()
 
@@ -656,7 +655,7 @@ Partial Public Class HAPmonitor_v1
                 Timer_getTemp_prog.Enabled = False
                 Timer_geterr.Enabled = False
             ElseIf WindowState = FormWindowState.Normal Or WindowState = FormWindowState.Maximized Then
-                If TabPage1.Focus = True Or TabPage2.Focus = True Or TabPage7.Focus = True Or TabPage9.Focus = True Then
+                If TabPage1.Focus = True Or TabPage2.Focus = True Or TabPage7.Focus = True Or TabPage9.Focus = True Or TabPage6.Focus = True Then
                     Timer_geterr.Enabled = True
                 ElseIf TabPage3.Focus = True Then
                     Timer_getTemp.Enabled = True

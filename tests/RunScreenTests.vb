@@ -108,10 +108,14 @@ Public Class RunScreenTests
             Assert.Contains("タイマー残時間", help(0))
             Assert.Contains("繰り返し回数", help(1))
 
-            Process.Start("xdotool", "search --onlyvisible --name HAPmonitor windowminimize").WaitForExit()
-            app.WaitFor(Function(f) Not f.Timer_geterr.Enabled)
-            Process.Start("xdotool", "search --name HAPmonitor windowactivate").WaitForExit()
-            app.WaitFor(Function(f) f.Timer_geterr.Enabled And f.Timer_getTemp.Enabled)
+            ' Restored on the trend page, error polling restarts; on the run page, its polling too.
+            For Each page In app.Read(Function(f) {f.TabPage6, f.TabPage3})
+                app.Do(Sub(f) f.TabControl1.SelectedTab = page)
+                Process.Start("xdotool", "search --onlyvisible --name HAPmonitor windowminimize").WaitForExit()
+                app.WaitFor(Function(f) Not f.Timer_geterr.Enabled)
+                Process.Start("xdotool", "search --name HAPmonitor windowactivate").WaitForExit()
+                app.WaitFor(Function(f) f.Timer_geterr.Enabled And (f.Timer_getTemp.Enabled Or page Is f.TabPage6))
+            Next
 
             app.Answer(DialogResult.No)
             app.Do(Sub(f) f.Close())
