@@ -2,9 +2,9 @@ Partial Public Class HAPmonitor_v1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shows the Japanese help text for the selected step 3 setting. It has no Handles clause, so
-    ''' it runs only when attached to a grid's CellEnter event with AddHandler. RowIndex alone picks
-    ''' the text, so the step 3 grid's rows must stay in the same order as the Case numbers here.
+    ''' Shows the Japanese help text for the selected step 3 setting, on the step 3 grid's
+    ''' CellEnter. RowIndex alone picks the text, so the step 3 grid's rows must stay in the same
+    ''' order as the Case numbers here.
     ''' </summary>
     Private Sub DataGridView_STP3_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView_STP3.CellEnter
 

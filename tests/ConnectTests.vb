@@ -23,9 +23,12 @@ Public Class ConnectTests
     <Fact>
     Public Sub Job4_PortWithoutComInItsNameIsNotOpened()
         Using app As New Program()
+            ' The stand-in's own pseudo-terminal opens as a port, but has no "COM" in its name.
+            Program.StartController()
+            Dim pty = Process.Start(New ProcessStartInfo("readlink", Program.Port) With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd().Trim()
             app.Do(Sub(f)
-                       f.ComboBox_comport.Items.Add("/dev/ttyS9")
-                       f.ComboBox_comport.SelectedItem = "/dev/ttyS9"
+                       f.ComboBox_comport.Items.Add(pty)
+                       f.ComboBox_comport.SelectedItem = pty
                        f.Button_COMconnect.PerformClick()
                    End Sub)
             Assert.False(app.Read(Function(f) f.SerialPort1.IsOpen))

@@ -3,7 +3,7 @@ Public Class ParameterTests
 
     <Fact>
     Public Sub Job10_OperationScreenReadWriteAndReadAll()
-        Using app = Program.Connected("0010 7", "3004 0", "000E 123")
+        Using app = Program.Connected("0010 7", "3004 0", "000E 123", "050E 77")
             Dim cells = Function(f As HAPmonitor_v2.HAPmonitor_v1) {f.DataGridView_opdisp.Rows(3).Cells(3).Value, f.DataGridView_opdisp.Rows(3).Cells(5).Value, f.DataGridView_opdisp.Rows(7).Cells(3).Value}
             app.Do(Sub(f) Program.Press(f.Button_read_opdisp))
             Assert.Equal({"7", "OFF：非表示", "12.3"}, app.Read(cells))
@@ -18,15 +18,17 @@ Public Class ParameterTests
             app.Do(Sub(f)
                        f.DataGridView_opdisp.Rows(2).Cells(3).Value = ""
                        f.DataGridView_opdisp.Rows(3).Cells(5).Value = ""
+                       f.DataGridView_SET5.Rows(7).Cells(3).Value = ""
                        Program.Press(f.Button_read_all)
                    End Sub)
-            Assert.Equal({"15", "ON：表示"}, app.Read(Function(f) {f.DataGridView_opdisp.Rows(2).Cells(3).Value, f.DataGridView_opdisp.Rows(3).Cells(5).Value}))
+            ' With ZonE 0 (one zone), At1 is the SV at 0002, not 050E.
+            Assert.Equal({"15", "ON：表示", "50.0"}, app.Read(Function(f) {f.DataGridView_opdisp.Rows(2).Cells(3).Value, f.DataGridView_opdisp.Rows(3).Cells(5).Value, f.DataGridView_SET5.Rows(7).Cells(3).Value}))
         End Using
     End Sub
 
     <Fact>
     Public Sub Job11_EachSetPageReadsFromAndWritesToItsRegisters()
-        Using app = Program.Connected("0102 45", "0212 45", "0310 900", "040A 35", "051C 75")
+        Using app = Program.Connected("0102 45", "0212 45", "0310 900", "040A 35", "050E 77")
             Dim results = app.Read(
                 Function(f)
                     Dim pages As (Grid As DataGridView, Read As Button, Write As Button, ReadRow As Integer, WriteRow As Integer, Typed As String, Register As String)() =
@@ -34,7 +36,7 @@ Public Class ParameterTests
                          (f.DataGridView_SET2, f.Button_read_SET2, f.Button_write_SET2, 9, 7, "12.5", "020E"),
                          (f.DataGridView_SET3, f.Button_read_SET3, f.Button_write_SET3, 8, 1, "30", "0302"),
                          (f.DataGridView_SET4, f.Button_read_SET4, f.Button_write_SET4, 5, 6, "55", "040C"),
-                         (f.DataGridView_SET5, f.Button_read_SET5, f.Button_write_SET5, 10, 11, "240", "051E")}
+                         (f.DataGridView_SET5, f.Button_read_SET5, f.Button_write_SET5, 7, 11, "240", "051E")}
                     Return pages.Select(Function(p)
                                             Program.Press(p.Read)
                                             Dim shown = CStr(p.Grid.Rows(p.ReadRow).Cells(3).Value)
@@ -43,7 +45,7 @@ Public Class ParameterTests
                                             Return shown & " " & f.getPV(p.Register)
                                         End Function).ToArray()
                 End Function)
-            Assert.Equal({"45 90", "4.5 125", "90.0 300", "35 55", "7.5 240"}, results)
+            Assert.Equal({"45 90", "4.5 125", "90.0 300", "35 55", "50.0 240"}, results)
         End Using
     End Sub
 

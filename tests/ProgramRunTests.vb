@@ -40,7 +40,7 @@ Public Class ProgramRunTests
     <Fact>
     Public Sub Job14_ProgramPagesReadWriteAndReadAll()
         ' page, row, register, value shown on read, value typed, value stored
-        Dim pages = {({"opdisp_prg", "0", "1000", "65.5", "70.2", "702"}), ({"SETP", "1", "1002", "3", "7", "7"}),
+        Dim pages = {({"opdisp_prg", "0", "1000", "65.5", "70.2", "702"}), ({"SETP", "4", "1008", "2.5", "3.5", "35"}),
                      ({"STP0", "0", "1100", "11", "21", "21"}), ({"STP1", "2", "1204", "60.0", "61.5", "615"}),
                      ({"STP8", "3", "1906", "45", "50", "50"})}
         Using app = Program.Connected(pages.Select(Function(p) p(2) & " " & Replace(p(3), ".", "")).ToArray())

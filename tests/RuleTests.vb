@@ -38,26 +38,6 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub ReadAllGivesTheSameWaitTimeAndAt1AsTheSingleReads()
-        Using app = Program.Connected("1006 1", "1008 25", "0500 0", "0002 500", "050E 77")
-            Dim singleReads = app.Read(Function(f)
-                                      Program.Press(f.Button_read_SETP)
-                                      Program.Press(f.Button_read_SET5)
-                                      Return {f.DataGridView_SETP.Rows(4).Cells(3).Value, f.DataGridView_SET5.Rows(7).Cells(3).Value}
-                                  End Function)
-            Assert.Equal({"2.5", "50.0"}, singleReads)
-            Dim all = app.Read(Function(f)
-                                   f.DataGridView_SETP.Rows(4).Cells(3).Value = ""
-                                   f.DataGridView_SET5.Rows(7).Cells(3).Value = ""
-                                   Program.Press(f.Button_read_all_prg)
-                                   Program.Press(f.Button_read_all)
-                                   Return {f.DataGridView_SETP.Rows(4).Cells(3).Value, f.DataGridView_SET5.Rows(7).Cells(3).Value}
-                               End Function)
-            Assert.Equal(singleReads, all)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub AFrameWhoseSumEndsIn00IsSentWithCheckByte00()
         Using app = Program.Connected()
             app.Answer(DialogResult.Yes)

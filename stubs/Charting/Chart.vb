@@ -1,6 +1,6 @@
 ' Stand-in for the framework's chart control (System.Windows.Forms.DataVisualization), which Mono
-' does not implement. It holds only what the program's designer sets, and paints the title, the
-' chart area's frame with its grid and axis titles, and the points of each line series.
+' does not implement. It holds only what the program's designer sets, and paints the title and
+' the chart area's frame with its grid and axis titles.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports System.Drawing
@@ -45,7 +45,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property ChartType As SeriesChartType = SeriesChartType.Line
         Public Property Legend As String = ""
         Public Property Name As String = ""
-        Public ReadOnly Property Points As New List(Of PointF)
     End Class
 
     Public Class Title
@@ -107,25 +106,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
             g.RotateTransform(-90)
             g.DrawString(area.AxisY.Title, Font, Brushes.Black, 0, 0)
             g.Restore(state)
-
-            ' Each line series is scaled to fill the frame.
-            Dim colors() As Color = {Color.Blue, Color.Red, Color.Green, Color.Orange}
-            For s As Integer = 0 To Series.Count - 1
-                Dim pts As List(Of PointF) = Series(s).Points
-                If Series(s).ChartType <> SeriesChartType.Line OrElse pts.Count < 2 Then Continue For
-                Dim minX As Single = pts.Min(Function(p) p.X), maxX As Single = pts.Max(Function(p) p.X)
-                Dim minY As Single = pts.Min(Function(p) p.Y), maxY As Single = pts.Max(Function(p) p.Y)
-                If maxX = minX Then maxX = minX + 1
-                If maxY = minY Then maxY = minY + 1
-                Dim screen(pts.Count - 1) As PointF
-                For i As Integer = 0 To pts.Count - 1
-                    screen(i) = New PointF(frame.Left + (pts(i).X - minX) / (maxX - minX) * frame.Width,
-                                           frame.Bottom - (pts(i).Y - minY) / (maxY - minY) * frame.Height)
-                Next
-                Using pen As New Pen(colors(s Mod colors.Length), 2)
-                    g.DrawLines(pen, screen)
-                End Using
-            Next
         End Sub
 
         ' Near puts a title at the start of the axis, Far at its end, Center in the middle.

@@ -1,6 +1,7 @@
 ' Stand-in for the hot-air generator's temperature controller (a device): NOT the real thing.
-' It answers the Modbus ASCII frames of the monitor program (see /work/shared/CONTROLLER.md)
-' from a table of registers, so the program can be run without the device.
+' It answers the Modbus ASCII frames of the monitor program (as getPV and SetSV in
+' src/HAPmonitor_v1.5.vb write them) from a table of registers, so the program can be run
+' without the device.
 '
 ' Usage: mono Controller.exe registers.txt
 ' Frames are read from standard input and each reply is written to standard output in one write.
