@@ -14,16 +14,16 @@ Partial Public Class HAPmonitor_v1
 
             'STP3　PXV
             DataGridView_STP3.Rows(0).Cells(3).Value = getPV("1400")      'ＰＶ値	Ａ
-            ' Each ElseIf calls getPV again instead of reusing one result, so the branches test
-            ' separate calls for the same address. When no branch matches, row 1 keeps whatever it
-            ' showed before.
-            If getPV("1402") = "0" Then                                   '動作状態	Ａ
+            ' The state is read once and every branch tests that one result. When no branch
+            ' matches, row 1 keeps whatever it showed before.
+            Dim mode1402 As String = getPV("1402")
+            If mode1402 = "0" Then                                        '動作状態	Ａ
                 DataGridView_STP3.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1402") = "1" Then                               '動作状態	Ａ
+            ElseIf mode1402 = "1" Then                                    '動作状態	Ａ
                 DataGridView_STP3.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1402") = "2" Then                               '動作状態	Ａ
+            ElseIf mode1402 = "2" Then                                    '動作状態	Ａ
                 DataGridView_STP3.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1402") = "3" Then                               '動作状態	Ａ
+            ElseIf mode1402 = "3" Then                                    '動作状態	Ａ
                 DataGridView_STP3.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             ' Rows 0 to 23 must already exist with at least four columns. A shorter grid throws
