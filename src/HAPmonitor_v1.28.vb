@@ -22,16 +22,16 @@ Partial Public Class HAPmonitor_v1
             '0:0=2,0000:長さ1
             DataGridView_STP7.Rows(0).Cells(3).Value = getPV("1800")
             '0:2=2,0000:長さ1
-            If (getPV("1802") = "0") Then
-                ' Every ElseIf calls getPV again, so this chain can send up to four reads of 1802,
-                ' and each test sees a fresh reply. A reply outside 0 to 3 matches nothing and
-                ' leaves row 1 with its previous value. The same holds for every chain below.
+            Dim mode1802 As String = getPV("1802")
+            If (mode1802 = "0") Then
+                ' 1802 is read once, and every test in this chain compares that same reply. A reply
+                ' outside 0 to 3 matches nothing and leaves row 1 with its previous value.
                 DataGridView_STP7.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf (getPV("1802") = "1") Then
+            ElseIf (mode1802 = "1") Then
                 DataGridView_STP7.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf (getPV("1802") = "2") Then
+            ElseIf (mode1802 = "2") Then
                 DataGridView_STP7.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf (getPV("1802") = "3") Then
+            ElseIf (mode1802 = "3") Then
                 DataGridView_STP7.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             '0:4=2,0000:長さ2
