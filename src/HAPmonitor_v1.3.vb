@@ -236,9 +236,9 @@ Partial Public Class HAPmonitor_v1
                             Label_measureTemp_ALPV.Text = "未設定"
                         ElseIf getPV("0400") = "2" And getPV("0200") = "0" Then
                             Label_measureTemp_ALPV.Text = "未設定"
-                        ElseIf getPV("0400") = "1" And getPV("0300") = "1" Or "2" Or "3" Or "4" Or "5" Or "6" Or "7" Or "8" Or "9" Or "10" Then
+                        ElseIf getPV("0400") = "1" And Array.IndexOf(New String() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10"}, getPV("0300")) >= 0 Then
                             Label_measureTemp_ALPV.Text = temPVint + "℃"
-                        ElseIf getPV("0400") = "2" And getPV("0200") = "1" Or "2" Or "3" Or "4" Or "5" Or "6" Or "7" Or "8" Or "9" Or "10" Then
+                        ElseIf getPV("0400") = "2" And Array.IndexOf(New String() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10"}, getPV("0200")) >= 0 Then
                             Label_measureTemp_ALPV.Text = temPVint + "℃"
                         End If
                     ElseIf getPV("0544") = "1" Then
@@ -269,7 +269,7 @@ Partial Public Class HAPmonitor_v1
                     Label_opMode.Text = "停止中"
                 ElseIf stat = "1" Then
                     Label_opMode.Text = "送風運転中"
-                ElseIf stat = "2" And getPV("0510") = "1" Or getPV("0514") = "1" Or getPV("0518") = "1" Or getPV("051A") = "1" Then
+                ElseIf stat = "2" And (getPV("0510") = "1" Or getPV("0514") = "1" Or getPV("0518") = "1" Or getPV("051A") = "1") Then
                     Label_opMode.Text = "オートチューニング実行中"
                 ElseIf stat = "2" Then
                     Label_opMode.Text = "熱風運転中"
