@@ -87,11 +87,13 @@ Partial Public Class HAPmonitor_v1
         If SerialPort1.IsOpen Then
             Dim msg As MsgBoxResult = MsgBox("オートチューニングを停止します。" & vbNewLine & "停止後も、熱風運転が継続されます。" & vbNewLine & "熱風発生機やその周辺状況を確認し、安全であることを確認してから停止を実行してください。", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical)
             If msg = MsgBoxResult.Yes Then
-                ' Both timers are shared by every range, so stopping here also stops polling for
-                ' any other zone that is still tuning.
+                ' Both timers are shared by every range, so they stop only when no other zone is
+                ' still tuning.
                 SetSV("0510", 0)
-                Timer_getTemp.Enabled = False
-                Timer_geterr.Enabled = False
+                If getPV("0514") = "0" And getPV("0518") = "0" And getPV("051A") = "0" Then
+                    Timer_getTemp.Enabled = False
+                    Timer_geterr.Enabled = False
+                End If
             ElseIf msg = MsgBoxResult.No Then
             End If
         Else
@@ -221,8 +223,10 @@ Partial Public Class HAPmonitor_v1
             Dim msg As MsgBoxResult = MsgBox("低温ゾーンのオートチューニングを停止します。" & vbNewLine & "停止後も、熱風運転が継続されます。" & vbNewLine & "熱風発生機やその周辺状況を確認し、安全であることを確認してから停止を実行してください。", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical)
             If msg = MsgBoxResult.Yes Then
                 SetSV("0510", 0)
-                Timer_getTemp.Enabled = False
-                Timer_geterr.Enabled = False
+                If getPV("0514") = "0" And getPV("0518") = "0" And getPV("051A") = "0" Then
+                    Timer_getTemp.Enabled = False
+                    Timer_geterr.Enabled = False
+                End If
             ElseIf msg = MsgBoxResult.No Then
             End If
         Else
@@ -291,8 +295,10 @@ Partial Public Class HAPmonitor_v1
             Dim msg As MsgBoxResult = MsgBox("中温ゾーンのオートチューニングを停止します。" & vbNewLine & "停止後も、熱風運転が継続されます。" & vbNewLine & "熱風発生機やその周辺状況を確認し、安全であることを確認してから停止を実行してください。", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical)
             If msg = MsgBoxResult.Yes Then
                 SetSV("0514", 0)
-                Timer_getTemp.Enabled = False
-                Timer_geterr.Enabled = False
+                If getPV("0510") = "0" And getPV("0518") = "0" And getPV("051A") = "0" Then
+                    Timer_getTemp.Enabled = False
+                    Timer_geterr.Enabled = False
+                End If
             ElseIf msg = MsgBoxResult.No Then
             End If
         Else
@@ -361,8 +367,10 @@ Partial Public Class HAPmonitor_v1
             Dim msg As MsgBoxResult = MsgBox("高温ゾーンのオートチューニングを停止します。" & vbNewLine & "停止後も、熱風運転が継続されます。" & vbNewLine & "熱風発生機やその周辺状況を確認し、安全であることを確認してから停止を実行してください。", MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question Or MsgBoxStyle.Critical)
             If msg = MsgBoxResult.Yes Then
                 SetSV("0518", 0)
-                Timer_getTemp.Enabled = False
-                Timer_geterr.Enabled = False
+                If getPV("0510") = "0" And getPV("0514") = "0" And getPV("051A") = "0" Then
+                    Timer_getTemp.Enabled = False
+                    Timer_geterr.Enabled = False
+                End If
             ElseIf msg = MsgBoxResult.No Then
             End If
         Else
