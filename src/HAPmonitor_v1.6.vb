@@ -325,7 +325,17 @@ Partial Public Class HAPmonitor_v1
 
             If getPV("5008") = "0" Then
 
-                If getPV("5004") = "0" Then
+                If getPV("5006") = "1" Then
+
+                    Dim result As DialogResult = MsgBox("熱風運転中です。" & vbCrLf &
+                                            "送風運転へ移行します。",
+                                            MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo)
+
+                    If result = Windows.Forms.DialogResult.Yes Then
+                        SetSV("5004", 1)
+                    End If
+
+                ElseIf getPV("5004") = "0" Then
 
                     Dim result As DialogResult = MsgBox("送風運転を開始します。" & vbCrLf &
                                                 "熱風発生機やその周辺状況を確認し、安全であることを確認してから運転を開始してください。",
@@ -347,18 +357,6 @@ Partial Public Class HAPmonitor_v1
                     If getPV("500C") = 1 Then
 
                         MsgBox("遅延タイマーカウント後も送風運転を継続します。")
-
-                    End If
-
-                    If getPV("5006") = "1" Then
-
-                        Dim result As DialogResult = MsgBox("熱風運転中です。" & vbCrLf &
-                                                "送風運転へ移行します。",
-                                                MsgBoxStyle.Exclamation Or MsgBoxStyle.YesNo)
-
-                        If result = Windows.Forms.DialogResult.Yes Then
-                            SetSV("5004", 1)
-                        End If
 
                     End If
 
