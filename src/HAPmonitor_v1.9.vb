@@ -397,7 +397,7 @@ Partial Public Class HAPmonitor_v1
                         MsgBox("［TS1L］設定範囲外です。正しい値を入力してください。")
                     End If
                 End If
-            ElseIf getPV("020C") = "3" Or "4" Then '偏差出力
+            ElseIf getPV("020C") = "3" Then '偏差出力
                 maxVal020E2 = (((getPVdecimal("0408")) - getPVdecimal("0406")) / 2)
                 minVal020E2 = 0.0
 
