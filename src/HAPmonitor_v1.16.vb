@@ -14,15 +14,16 @@ Partial Public Class HAPmonitor_v1
             ' Addresses are hex strings. Moving or inserting a row means changing both the address
             ' and the row index to keep the formula true.
             DataGridView_STP1.Rows(0).Cells(3).Value = getPV("1200") '設定値(SP1)
-            ' Each ElseIf calls getPV again, so every test is a separate read. A value that
+            ' The mode is read once and every test compares that one reply. A value that
             ' matches no branch leaves the cell holding whatever it showed before.
-            If getPV("1202") = "0" Then '運転モード
+            Dim mode1202 As String = getPV("1202")
+            If mode1202 = "0" Then '運転モード
                 DataGridView_STP1.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1202") = "1" Then
+            ElseIf mode1202 = "1" Then
                 DataGridView_STP1.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1202") = "2" Then
+            ElseIf mode1202 = "2" Then
                 DataGridView_STP1.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1202") = "3" Then
+            ElseIf mode1202 = "3" Then
                 DataGridView_STP1.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             ' Values read with getPVdecimal are written to the cell as returned, with no text

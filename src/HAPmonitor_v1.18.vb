@@ -16,12 +16,13 @@ Partial Public Class HAPmonitor_v1
             ' Row n reads hex address 1300 plus 2n, so row 5 reads 130A and row 23 reads 132E. A
             ' new row must keep this step of two.
             DataGridView_STP2.Rows(0).Cells(3).Value = getPV(CStr("1300"))
-            ' Every ElseIf calls getPV again, so a reply of "3" costs four reads of 1302. A reply
-            ' matching no branch leaves the cell holding its previous text.
-            If getPV(CStr("1302")) = "0" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV(CStr("1302")) = "1" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV(CStr("1302")) = "2" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV(CStr("1302")) = "3" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "3：プログラム終了"
+            ' 1302 is read once and every test compares that one reply. A reply matching no
+            ' branch leaves the cell holding its previous text.
+            Dim mode1302 As String = getPV("1302")
+            If mode1302 = "0" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "0：熱風運転"
+            ElseIf mode1302 = "1" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "1：送風運転"
+            ElseIf mode1302 = "2" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "2：停止"
+            ElseIf mode1302 = "3" Then : DataGridView_STP2.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP2.Rows(2).Cells(3).Value = getPVdecimal(CStr("1304"))
             DataGridView_STP2.Rows(3).Cells(3).Value = getPV(CStr("1306"))

@@ -13,16 +13,17 @@ Partial Public Class HAPmonitor_v1
             ' on.
             Timer_getTemp.Enabled = False
             DataGridView_STP4.Item(3, 0).Value = getPV("1500")
-            ' Every ElseIf calls getPV again, so the register is requested once for each test
-            ' made. Matching is exact string equality. A value outside the listed codes leaves the
-            ' cell holding whatever it showed before.
-            If getPV("1502") = "0" Then
+            ' The register is read once and every test compares that one reply. Matching is exact
+            ' string equality. A value outside the listed codes leaves the cell holding whatever
+            ' it showed before.
+            Dim mode1502 As String = getPV("1502")
+            If mode1502 = "0" Then
                 DataGridView_STP4.Item(3, 1).Value = "0：熱風運転"
-            ElseIf getPV("1502") = "1" Then
+            ElseIf mode1502 = "1" Then
                 DataGridView_STP4.Item(3, 1).Value = "1：送風運転"
-            ElseIf getPV("1502") = "2" Then
+            ElseIf mode1502 = "2" Then
                 DataGridView_STP4.Item(3, 1).Value = "2：停止"
-            ElseIf getPV("1502") = "3" Then
+            ElseIf mode1502 = "3" Then
                 DataGridView_STP4.Item(3, 1).Value = "3：プログラム終了"
             End If
             DataGridView_STP4.Item(3, 2).Value = getPVdecimal("1504")

@@ -21,16 +21,17 @@ Partial Public Class HAPmonitor_v1
             ' back on.
             Timer_getTemp.Enabled() = False
             DataGridView_STP5.Rows(0).Cells(3).Value = getPV("1600")
-            ' Each ElseIf calls getPV again rather than reusing one result, so a single row can
-            ' cost several calls. Matching is by exact string, so a value outside the listed
-            ' codes, or one with padding, leaves the cell with whatever it showed before.
-            If getPV("1602") = "0" Then
+            ' The mode is read once and every test compares that one reply. Matching is by exact
+            ' string, so a value outside the listed codes, or one with padding, leaves the cell
+            ' with whatever it showed before.
+            Dim mode1602 As String = getPV("1602")
+            If mode1602 = "0" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1602") = "1" Then
+            ElseIf mode1602 = "1" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1602") = "2" Then
+            ElseIf mode1602 = "2" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1602") = "3" Then
+            ElseIf mode1602 = "3" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP5.Rows(2).Cells(3).Value = getPVdecimal("1604")

@@ -22,17 +22,17 @@ Partial Public Class HAPmonitor_v1
             'rev03:get PV
             DataGridView_STP6.Rows(0).Cells(3).Value = getPV("1700")
 
-            ' Each ElseIf calls getPV again instead of reusing one result, so a chain can make as
-            ' many calls as it has branches. A code outside the listed strings matches no branch
-            ' and leaves the cell's earlier text in place. Matching is plain string equality, so
-            ' "01" would not match "1".
-            If getPV("1702") = "0" Then
+            ' The mode is read once and every test compares that one reply. A code outside the
+            ' listed strings matches no branch and leaves the cell's earlier text in place.
+            ' Matching is plain string equality, so "01" would not match "1".
+            Dim mode1702 As String = getPV("1702")
+            If mode1702 = "0" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1702") = "1" Then
+            ElseIf mode1702 = "1" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1702") = "2" Then
+            ElseIf mode1702 = "2" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1702") = "3" Then
+            ElseIf mode1702 = "3" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
 

@@ -15,15 +15,16 @@ Partial Public Class HAPmonitor_v1
             ' throws.
             DataGridView_STP8.Rows(0).Cells(3).Value = getPV("1900")
 
-            ' Each branch calls getPV again, so one field can take several reads: a "3" costs four
-            ' reads of 1902. An unlisted code leaves the cell showing whatever it held before.
-            If getPV("1902") = "0" Then
+            ' 1902 is read once and every branch compares that one reply. An unlisted code leaves
+            ' the cell showing whatever it held before.
+            Dim mode1902 As String = getPV("1902")
+            If mode1902 = "0" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1902") = "1" Then
+            ElseIf mode1902 = "1" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1902") = "2" Then
+            ElseIf mode1902 = "2" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1902") = "3" Then
+            ElseIf mode1902 = "3" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
 

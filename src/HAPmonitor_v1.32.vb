@@ -67,13 +67,14 @@ Partial Public Class HAPmonitor_v1
             ' same offset inside its block, so an address is the block base plus the offset. For
             ' example, the step run time is base + 04, which is 1204 here and 1904 for STEP7.
             ' Operating-mode codes run from 0 to 3.
-            If getPV("1202") = "0" Then
+            Dim mode1202 As String = getPV("1202")
+            If mode1202 = "0" Then
                 DataGridView_STP1.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1202") = "1" Then
+            ElseIf mode1202 = "1" Then
                 DataGridView_STP1.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1202") = "2" Then
+            ElseIf mode1202 = "2" Then
                 DataGridView_STP1.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1202") = "3" Then
+            ElseIf mode1202 = "3" Then
                 DataGridView_STP1.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             ' Run time, alarm values, supply temperature and the derivative fields go through
@@ -211,13 +212,14 @@ Partial Public Class HAPmonitor_v1
             DataGridView_STP2.Rows(0).Cells(3).Value = getPV("1300")        '運転状態
             ' STEP1 block: base 1300, shown in DataGridView_STP2. The offsets and row layout are
             ' the same as for STEP0, so the mode is at 1302 and the run time at 1304.
-            If getPV("1302") = "0" Then
+            Dim mode1302 As String = getPV("1302")
+            If mode1302 = "0" Then
                 DataGridView_STP2.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1302") = "1" Then
+            ElseIf mode1302 = "1" Then
                 DataGridView_STP2.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1302") = "2" Then
+            ElseIf mode1302 = "2" Then
                 DataGridView_STP2.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1302") = "3" Then
+            ElseIf mode1302 = "3" Then
                 DataGridView_STP2.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP2.Rows(2).Cells(3).Value = getPVdecimal("1304") 'ステップ運転時間
@@ -337,13 +339,14 @@ Partial Public Class HAPmonitor_v1
             DataGridView_STP3.Rows(0).Cells(3).Value = getPV("1400")        '運転状態
             ' STEP2 block: base 1400, shown in DataGridView_STP3, with the same offsets and row
             ' layout. Mode codes 0 to 3 are read at 1402.
-            If getPV("1402") = "0" Then
+            Dim mode1402 As String = getPV("1402")
+            If mode1402 = "0" Then
                 DataGridView_STP3.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1402") = "1" Then
+            ElseIf mode1402 = "1" Then
                 DataGridView_STP3.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1402") = "2" Then
+            ElseIf mode1402 = "2" Then
                 DataGridView_STP3.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1402") = "3" Then
+            ElseIf mode1402 = "3" Then
                 DataGridView_STP3.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
 
@@ -464,13 +467,14 @@ Partial Public Class HAPmonitor_v1
             DataGridView_STP4.Rows(0).Cells(3).Value = getPV("1500")        '運転状態
             ' STEP3 block: base 1500, shown in DataGridView_STP4, with the same offsets and row
             ' layout.
-            If getPV("1502") = "0" Then
+            Dim mode1502 As String = getPV("1502")
+            If mode1502 = "0" Then
                 DataGridView_STP4.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1502") = "1" Then
+            ElseIf mode1502 = "1" Then
                 DataGridView_STP4.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1502") = "2" Then
+            ElseIf mode1502 = "2" Then
                 DataGridView_STP4.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1502") = "3" Then
+            ElseIf mode1502 = "3" Then
                 DataGridView_STP4.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP4.Rows(2).Cells(3).Value = getPVdecimal("1504") 'ステップ運転時間
@@ -590,13 +594,14 @@ Partial Public Class HAPmonitor_v1
             DataGridView_STP5.Rows(0).Cells(3).Value = getPV("1600")        '運転状態
             ' STEP4 block: base 1600, shown in DataGridView_STP5, with the same offsets and row
             ' layout.
-            If getPV("1602") = "0" Then
+            Dim mode1602 As String = getPV("1602")
+            If mode1602 = "0" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1602") = "1" Then
+            ElseIf mode1602 = "1" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1602") = "2" Then
+            ElseIf mode1602 = "2" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1602") = "3" Then
+            ElseIf mode1602 = "3" Then
                 DataGridView_STP5.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP5.Rows(2).Cells(3).Value = getPVdecimal("1604") 'ステップ運転時間
@@ -716,13 +721,14 @@ Partial Public Class HAPmonitor_v1
             DataGridView_STP6.Rows(0).Cells(3).Value = getPV("1700")        '運転状態
             ' STEP5 block: base 1700, shown in DataGridView_STP6, with the same offsets and row
             ' layout.
-            If getPV("1702") = "0" Then
+            Dim mode1702 As String = getPV("1702")
+            If mode1702 = "0" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1702") = "1" Then
+            ElseIf mode1702 = "1" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1702") = "2" Then
+            ElseIf mode1702 = "2" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1702") = "3" Then
+            ElseIf mode1702 = "3" Then
                 DataGridView_STP6.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP6.Rows(2).Cells(3).Value = getPVdecimal("1704") 'ステップ運転時間
@@ -842,13 +848,14 @@ Partial Public Class HAPmonitor_v1
             DataGridView_STP7.Rows(0).Cells(3).Value = getPV("1800")        '運転状態
             ' STEP6 block: base 1800, shown in DataGridView_STP7, with the same offsets and row
             ' layout.
-            If getPV("1802") = "0" Then
+            Dim mode1802 As String = getPV("1802")
+            If mode1802 = "0" Then
                 DataGridView_STP7.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1802") = "1" Then
+            ElseIf mode1802 = "1" Then
                 DataGridView_STP7.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1802") = "2" Then
+            ElseIf mode1802 = "2" Then
                 DataGridView_STP7.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1802") = "3" Then
+            ElseIf mode1802 = "3" Then
                 DataGridView_STP7.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP7.Rows(2).Cells(3).Value = getPVdecimal("1804") 'ステップ運転時間
@@ -968,13 +975,14 @@ Partial Public Class HAPmonitor_v1
             DataGridView_STP8.Rows(0).Cells(3).Value = getPV("1900")        '運転状態
             ' STEP7 block: base 1900, shown in DataGridView_STP8. This is the last step read, so
             ' adding a step means a new grid and a new block at base 1A00 with the same offsets.
-            If getPV("1902") = "0" Then
+            Dim mode1902 As String = getPV("1902")
+            If mode1902 = "0" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "0：熱風運転"
-            ElseIf getPV("1902") = "1" Then
+            ElseIf mode1902 = "1" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "1：送風運転"
-            ElseIf getPV("1902") = "2" Then
+            ElseIf mode1902 = "2" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "2：停止"
-            ElseIf getPV("1902") = "3" Then
+            ElseIf mode1902 = "3" Then
                 DataGridView_STP8.Rows(1).Cells(3).Value = "3：プログラム終了"
             End If
             DataGridView_STP8.Rows(2).Cells(3).Value = getPVdecimal("1904") 'ステップ運転時間
