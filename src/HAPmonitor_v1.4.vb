@@ -160,7 +160,7 @@ Partial Public Class HAPmonitor_v1
                     Label_opMode_prog.Text = "送風運転中"
                 ElseIf stat = "1" And getPV("500C") = "1" Then
                     Label_opMode_prog.Text = "送風運転中（遅延運転中）"
-                ElseIf stat = "2" And getPV("0510") = "1" Or getPV("0514") = "1" Or getPV("0518") = "1" Or getPV("051A") = "1" Then
+                ElseIf stat = "2" And (getPV("0510") = "1" Or getPV("0514") = "1" Or getPV("0518") = "1" Or getPV("051A") = "1") Then
                     Label_opMode_prog.Text = "オートチューニング実行中"
                 ElseIf stat = "2" Then
                     Label_opMode_prog.Text = "熱風運転中"
