@@ -13,6 +13,11 @@ Public Class MonitorTests
             Assert.Equal({"25℃", "31℃", "送風運転中", "タイマー運転中", "7分", "12.3%"},
                          app.Read(Function(f) {f.Label_measureTemp.Text, f.Label_measureTemp_ALPV.Text, f.Label_opMode.Text, f.Label_tmMode.Text, f.Label_tm_m.Text, f.Label_output.Text}))
             Assert.Contains("（ISEL ： 1）", app.Read(Function(f) f.Label_ISEL.Text))
+            app.Do(Sub(f)
+                       f.SetSV("5008", "1")
+                       f.SetSV("0514", "1")
+                   End Sub)
+            app.WaitFor(Function(f) f.Label_opMode.Text = "プログラム運転中")
         End Using
     End Sub
 

@@ -4,7 +4,7 @@ Public Class ProgramRunTests
 
     <Fact>
     Public Sub Job12_ProgramScreenShowsTheRunningStep()
-        Using app = Program.Connected("0544 1", "500A 3", "5008 1", "500E 3", "0014 42", "0016 5", "000E 250", "1404 800", "0008 31", "141C 1")
+        Using app = Program.Connected("0544 1", "500A 3", "5008 1", "500E 3", "0014 42", "0016 5", "000E 250", "1404 800", "0008 31", "141C 1", "0514 1")
             app.Do(Sub(f)
                        Program.Show(f.Label_step_n)
                        For Each box In {f.CheckBox_ALPV_prog, f.CheckBox_isel_prog, f.CheckBox_opMode_prog, f.CheckBox_pro_con, f.CheckBox_MV_prog, f.CheckBox_step_n, f.CheckBox_step_m, f.CheckBox_re_pro}
@@ -21,9 +21,14 @@ Public Class ProgramRunTests
 
     <Fact>
     Public Sub Job13_ProgramScreenRunsBlowerHotAirAndStops()
-        Using app = Program.Connected("0544 1")
+        Using app = Program.Connected("0544 1", "5004 1", "5006 1", "500A 2")
             Dim states As New List(Of String)
-            app.Do(Sub(f) Program.Show(f.GroupBox8))
+            app.Answer(DialogResult.No)
+            Assert.Equal("2", app.Read(Function(f)
+                                           Program.Press(f.Button_blower_prog)
+                                           Return f.getPV("500A")
+                                       End Function))
+            Assert.Equal("熱風運転中です。" & vbCrLf & "送風運転へ移行します。", app.Messages.Last())
             For Each name In {"run", "blower", "hotair", "stopAll"}
                 Dim button = name & "_prog"
                 app.Answer(DialogResult.Yes)
@@ -87,8 +92,10 @@ Public Class ProgramRunTests
                    End Sub)
             Assert.Equal("200.0", app.Read(Function(f) f.TextBox_AT2.Text))
             app.Do(Sub(f) f.TextBox_AT2.Text = "150.5")
-            Assert.Equal({"1505", "1", "0", "1", "0"}, {confirm(Function(f) f.Button_AT2SET, "0512"), confirm(Function(f) f.Button_AT2ON, "0514"), confirm(Function(f) f.Button_AT2OFF, "0514"),
-                                                        confirm(Function(f) f.Button_ATallON, "051A"), confirm(Function(f) f.Button_ATallOFF, "051A")})
+            Assert.Equal({"1505", "1", "1", "0"}, {confirm(Function(f) f.Button_AT2SET, "0512"), confirm(Function(f) f.Button_AT2ON, "0514"), confirm(Function(f) f.Button_ATallON, "051A"),
+                                                   confirm(Function(f) f.Button_AT2OFF, "0514")})
+            Assert.True(app.Read(Function(f) f.Timer_getTemp.Enabled AndAlso f.Timer_geterr.Enabled))
+            Assert.Equal("0", confirm(Function(f) f.Button_ATallOFF, "051A"))
         End Using
     End Sub
 
