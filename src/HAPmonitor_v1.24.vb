@@ -19,7 +19,7 @@ Partial Public Class HAPmonitor_v1
 
             ' The timer is switched off before the first read, and this handler does not turn it
             ' back on.
-            Timer_getTemp.Enabled() = False
+            Timer_getTemp.Enabled = False
             DataGridView_STP5.Rows(0).Cells(3).Value = getPV("1600")
             ' The mode is read once and every test compares that one reply. Matching is by exact
             ' string, so a value outside the listed codes, or one with padding, leaves the cell
