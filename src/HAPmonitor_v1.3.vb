@@ -203,19 +203,19 @@ Partial Public Class HAPmonitor_v1
 
     Private Sub Timer_getTemp_Tick(sender As Object, e As EventArgs) Handles Timer_getTemp.Tick
         If SerialPort1.IsOpen = True Then
-            Dim temPVdec As String
-            Dim temPVint As String
+            Dim temPV As String
+            Dim temALPV As String
 
             ' Comparing with the number 0 converts the reply to a number, so a non-numeric reply
             ' throws InvalidCastException. "0" selects the integer reading and "1" the decimal
-            ' reading. Any other value leaves temPVdec as Nothing, so the label shows only "℃".
+            ' reading. Any other value leaves temPV as Nothing, so the label shows only "℃".
             If getPV("040E") = 0 Then
-                temPVdec = getPV("0000")
+                temPV = getPV("0000")
             ElseIf getPV("040E") = 1 Then
-                temPVdec = getPVdecimal("0000")
+                temPV = getPVdecimal("0000")
             End If
 
-            Label_measureTemp.Text = temPVdec + "℃"
+            Label_measureTemp.Text = temPV + "℃"
 
             If CheckBox_ALPV.Checked = True Then
                 ' And binds tighter than Or, so this reads (0400 = "1" And 0300 = "0") Or (0400 =
@@ -224,9 +224,9 @@ Partial Public Class HAPmonitor_v1
                     Label_measureTemp_ALPV.Text = "----℃"
                 Else
                     If getPV("040E") = 0 Then
-                        temPVint = getPV("0008")
+                        temALPV = getPV("0008")
                     ElseIf getPV("040E") = 1 Then
-                        temPVint = getPVdecimal("0008")
+                        temALPV = getPVdecimal("0008")
                     End If
 
                     ' The second reading is shown only when getPV("0544") is "0". A "1" shows the
@@ -237,9 +237,9 @@ Partial Public Class HAPmonitor_v1
                         ElseIf getPV("0400") = "2" And getPV("0200") = "0" Then
                             Label_measureTemp_ALPV.Text = "未設定"
                         ElseIf getPV("0400") = "1" And Array.IndexOf(New String() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10"}, getPV("0300")) >= 0 Then
-                            Label_measureTemp_ALPV.Text = temPVint + "℃"
+                            Label_measureTemp_ALPV.Text = temALPV + "℃"
                         ElseIf getPV("0400") = "2" And Array.IndexOf(New String() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10"}, getPV("0200")) >= 0 Then
-                            Label_measureTemp_ALPV.Text = temPVint + "℃"
+                            Label_measureTemp_ALPV.Text = temALPV + "℃"
                         End If
                     ElseIf getPV("0544") = "1" Then
                         Label_measureTemp_ALPV.Text = "----℃"
