@@ -257,101 +257,101 @@ Partial Public Class HAPmonitor_v1
 
     '-------------------------------header of communication------------------------------
     Public Function getTimerRemaining() As String
-        Dim var3, Sum3, Sum4, var4 As Integer
-        var3 = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
+        Dim slaveAddress, byteSum, checkByte As Integer
+        slaveAddress = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
         Dim slave_id_hex As String = Hex(NumericUpDown_slaveAdr.Text)          'to convert DEC to HEX
         Dim sndHead As String
 
         ' Fixed read of two registers at 0010. For slave 1: 1+3+2+0x10 = 22, and 256 - 22 = 234 =
         ' "ea".
-        Sum3 = var3 + &H3 + &H2 + &H10
-        Sum4 = (256 - (Sum3 And &HFF)) And &HFF
+        byteSum = slaveAddress + &H3 + &H2 + &H10
+        checkByte = (256 - (byteSum And &HFF)) And &HFF
         ' Unlike getPV, this string is returned without ToUpper, so the check digits may be
         ' lowercase.
-        sndHead = ":" & slave_id_hex.PadLeft(2, "0") & "0300100002" & Convert.ToString(Sum4, 16).PadLeft(2, "0") & vbCrLf
+        sndHead = ":" & slave_id_hex.PadLeft(2, "0") & "0300100002" & Convert.ToString(checkByte, 16).PadLeft(2, "0") & vbCrLf
 
         Return sndHead
 
     End Function
 
     ''' <summary>
-    ''' Reads two consecutive registers starting at address a (four hex digits) with a Modbus ASCII
+    ''' Reads two consecutive registers starting at address (four hex digits) with a Modbus ASCII
     ''' style function 03 request. Returns the combined 32-bit value as a decimal string. Returns
     ''' Nothing when the port is closed or any step throws.
     ''' </summary>
-    Public Function getPV(ByVal a As String) As String
-        Dim b As String
-        Dim c As Integer
+    Public Function getPV(ByVal address As String) As String
+        Dim result As String
+        Dim registerValue As Integer
 
         Try
             If SerialPort1.IsOpen = True Then
-                Dim var1, Sum1, Sum2, var2 As Integer
-                var1 = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
+                Dim slaveAddress, byteSum, checkByte As Integer
+                slaveAddress = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
                 Dim slave_id_hex As String = Hex(NumericUpDown_slaveAdr.Text)          'to convert DEC to HEX
 
                 ' The check byte is the low byte of 256 minus the low byte of the sum of all frame
                 ' bytes. The count high byte 00 adds nothing, so it is left out of the sum.
-                Sum1 = var1 + &H3 + Convert.ToInt32(Mid(a, 1, 2), 16) + Convert.ToInt32(Mid(a, 3, 2), 16) + &H2
-                Sum2 = (256 - (Sum1 And &HFF)) And &HFF
-                ' Example: slave 1 and a = "5010" give ":0103501000029A" plus CRLF, since
+                byteSum = slaveAddress + &H3 + Convert.ToInt32(Mid(address, 1, 2), 16) + Convert.ToInt32(Mid(address, 3, 2), 16) + &H2
+                checkByte = (256 - (byteSum And &HFF)) And &HFF
+                ' Example: slave 1 and address = "5010" give ":0103501000029A" plus CRLF, since
                 ' 01+03+50+10+00+02 = 0x66 and 0x100 - 0x66 = 0x9A.
-                Dim sndHead As String = ":" & slave_id_hex.PadLeft(2, "0") & "03" & a & "0002" & Convert.ToString(Sum2, 16).PadLeft(2, "0") & vbCrLf
+                Dim sndHead As String = ":" & slave_id_hex.PadLeft(2, "0") & "03" & address & "0002" & Convert.ToString(checkByte, 16).PadLeft(2, "0") & vbCrLf
 
                 SerialPort1.Write(sndHead.ToUpper())
                 ' Gives the controller time to answer before reading. Every read blocks the caller
                 ' for at least 100 ms.
                 System.Threading.Thread.Sleep(100)
                 receivedData = ReceivedSerialData()
-                ' With no reply, or a reply of the wrong length, c stays 0 and "0" is returned.
-                ' The disconnect check in Timer_geterr_Tick depends on this.
+                ' With no reply, or a reply of the wrong length, registerValue stays 0 and "0" is
+                ' returned. The disconnect check in Timer_geterr_Tick depends on this.
                 If receivedData = Nothing Then
                 ElseIf receivedData.Length = 19 Then
-                    Dim xx As String = Mid(receivedData, 12, 4)
-                    Dim xxx As String = Mid(receivedData, 8, 4)
+                    Dim highWord As String = Mid(receivedData, 12, 4)
+                    Dim lowWord As String = Mid(receivedData, 8, 4)
                     ' The second register is put in front as the high word. Example: data
                     ' "00010000" becomes "00000001", which is 1.
-                    Dim x As String = xx & xxx
+                    Dim hexValue As String = highWord & lowWord
 
                     ' Eight hex digits with the top bit set parse as a negative Int32, e.g.
                     ' "FFFFFFFF" gives -1.
-                    c = Convert.ToInt32(x, 16)
+                    registerValue = Convert.ToInt32(hexValue, 16)
                 Else
                     Timer_getTemp.Enabled = False
                     Timer_getTemp_prog.Enabled = False
                 End If
 
-                b = Convert.ToString(c)
-                Return b
+                result = Convert.ToString(registerValue)
+                Return result
             End If
         Catch ex As Exception
         End Try
 
     End Function
-    Public Function getPVdecimal(ByVal a As String) As String
-        Dim b As String
-        Dim c As Integer
+    Public Function getPVdecimal(ByVal address As String) As String
+        Dim result As String
+        Dim registerValue As Integer
 
         Try
             If SerialPort1.IsOpen = True Then
-                Dim var1, Sum1, Sum2, var2 As Integer
+                Dim slaveAddress, byteSum, checkByte As Integer
 
-                var1 = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
+                slaveAddress = CInt(NumericUpDown_slaveAdr.Text)                      '00 00 03 to FF for 255, 00 as perspective to all
 
                 Dim slave_id_hex As String = Hex(NumericUpDown_slaveAdr.Text)          'to convert DEC to HEX
 
-                Sum1 = var1 + &H3 + Convert.ToInt32(Mid(a, 1, 2), 16) + Convert.ToInt32(Mid(a, 3, 2), 16) + &H2
-                Sum2 = (256 - (Sum1 And &HFF)) And &HFF
-                Dim sndHead As String = ":" & slave_id_hex.PadLeft(2, "0") & "03" & a & "0002" & Convert.ToString(Sum2, 16).PadLeft(2, "0") & vbCrLf
+                byteSum = slaveAddress + &H3 + Convert.ToInt32(Mid(address, 1, 2), 16) + Convert.ToInt32(Mid(address, 3, 2), 16) + &H2
+                checkByte = (256 - (byteSum And &HFF)) And &HFF
+                Dim sndHead As String = ":" & slave_id_hex.PadLeft(2, "0") & "03" & address & "0002" & Convert.ToString(checkByte, 16).PadLeft(2, "0") & vbCrLf
 
                 SerialPort1.Write(sndHead.ToUpper())
                 System.Threading.Thread.Sleep(100)
                 receivedData = ReceivedSerialData()
                 If receivedData = Nothing Then
                 ElseIf receivedData.Length = 19 Then
-                    Dim xx As String = Mid(receivedData, 12, 4)
-                    Dim xxx As String = Mid(receivedData, 8, 4)
-                    Dim x As String = xx & xxx
-                    c = Convert.ToInt32(x, 16)
+                    Dim highWord As String = Mid(receivedData, 12, 4)
+                    Dim lowWord As String = Mid(receivedData, 8, 4)
+                    Dim hexValue As String = highWord & lowWord
+                    registerValue = Convert.ToInt32(hexValue, 16)
                 Else
                     Timer_getTemp.Enabled = False
                     Timer_getTemp_prog.Enabled = False
@@ -359,8 +359,8 @@ Partial Public Class HAPmonitor_v1
 
                 ' The register holds tenths, so 235 becomes "23.5". An empty or bad reply gives
                 ' "0.0".
-                b = Convert.ToString(String.Format("{0:0.0}", c / 10))
-                Return b
+                result = Convert.ToString(String.Format("{0:0.0}", registerValue / 10))
+                Return result
             End If
         Catch ex As Exception
         End Try
@@ -368,34 +368,34 @@ Partial Public Class HAPmonitor_v1
     End Function
 
     ''' <summary>
-    ''' Writes integer b to the two registers starting at a with function 10. Returns the sent
-    ''' frame, a space and the raw reply, for display.
+    ''' Writes integer value to the two registers starting at address with function 10. Returns
+    ''' the sent frame, a space and the raw reply, for display.
     ''' </summary>
-    Public Function SetSV(ByVal a As String, ByVal b As String) As String
+    Public Function SetSV(ByVal address As String, ByVal value As String) As String
         Dim write_sv As Integer
         Dim wsv_converted As String
-        Dim mystr As String
+        Dim frameAndReply As String
         Try
             If SerialPort1.IsOpen = True Then
-                write_sv = Convert.ToInt32(b, 10)
+                write_sv = Convert.ToInt32(value, 10)
                 wsv_converted = Convert.ToString(write_sv, 16)
-                ' A negative b already gives eight hex digits in two's complement (e.g. -1 gives
-                ' "ffffffff"), so the loop does not run.
+                ' A negative value already gives eight hex digits in two's complement (e.g. -1
+                ' gives "ffffffff"), so the loop does not run.
                 Do Until wsv_converted.Length = 8
                     wsv_converted = "0" & wsv_converted
                 Loop
-                Dim var10, Sum10, Sum11, var11 As Integer
+                Dim slaveAddress, byteSum, checkByte As Integer
 
-                var10 = CInt(NumericUpDown_slaveAdr.Text)
+                slaveAddress = CInt(NumericUpDown_slaveAdr.Text)
                 Dim slave_id_hex As String = Hex(NumericUpDown_slaveAdr.Text)
 
-                ' Example: slave 1, a = "5000", b = "1": 01+10+50+00+02+04+00+00+00+01 = 0x68, and
-                ' 256 - 0x68 = 0x98.
-                Sum10 = var10 + &H10 + Convert.ToInt32(Mid(a, 1, 2), 16) + Convert.ToInt32(Mid(a, 3, 2), 16) + &H2 + &H4 + Convert.ToInt32(Mid(wsv_converted, 1, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 3, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 5, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 7, 2), 16)
-                Sum11 = (256 - (Sum10 And &HFF)) And &HFF
+                ' Example: slave 1, address = "5000", value = "1": 01+10+50+00+02+04+00+00+00+01 =
+                ' 0x68, and 256 - 0x68 = 0x98.
+                byteSum = slaveAddress + &H10 + Convert.ToInt32(Mid(address, 1, 2), 16) + Convert.ToInt32(Mid(address, 3, 2), 16) + &H2 + &H4 + Convert.ToInt32(Mid(wsv_converted, 1, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 3, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 5, 2), 16) + Convert.ToInt32(Mid(wsv_converted, 7, 2), 16)
+                checkByte = (256 - (byteSum And &HFF)) And &HFF
                 ' The data is sent low word first, the same word order getPV reads back. The frame
                 ' for the example above is ":011050000002040001000098".
-                Dim sndHead_write As String = ":" & slave_id_hex.PadLeft(2, "0") & "10" & a & "000204" & Mid(wsv_converted, 5, 2) & Mid(wsv_converted, 7, 2) & Mid(wsv_converted, 1, 2) & Mid(wsv_converted, 3, 2) & Convert.ToString(Sum11, 16).PadLeft(2, "0") & vbCrLf
+                Dim sndHead_write As String = ":" & slave_id_hex.PadLeft(2, "0") & "10" & address & "000204" & Mid(wsv_converted, 5, 2) & Mid(wsv_converted, 7, 2) & Mid(wsv_converted, 1, 2) & Mid(wsv_converted, 3, 2) & Convert.ToString(checkByte, 16).PadLeft(2, "0") & vbCrLf
                 SerialPort1.Write(sndHead_write.ToUpper())
                 System.Threading.Thread.Sleep(100)
 
@@ -403,14 +403,14 @@ Partial Public Class HAPmonitor_v1
                 receivedData = ReceivedSerialData()
                 If receivedData = Nothing Then
                 ElseIf receivedData.Length = 17 Then
-                    Dim fgh As String = Mid(receivedData, 6, 4)
-                    Dim damy As Integer = Convert.ToInt32(fgh, 16)
+                    Dim replyAddress As String = Mid(receivedData, 6, 4)
+                    Dim replyAddressValue As Integer = Convert.ToInt32(replyAddress, 16)
                 Else
                     Timer_getTemp.Enabled = False
                     Timer_getTemp_prog.Enabled = False
                 End If
-                mystr = sndHead_write.ToUpper() & " " & receivedData
-                Return mystr
+                frameAndReply = sndHead_write.ToUpper() & " " & receivedData
+                Return frameAndReply
             End If
         Catch ex As Exception
 
