@@ -75,8 +75,8 @@ Partial Public Class HAPmonitor_v1
 
                 'プログラムONなら
             ElseIf getPV("0544") = 1 Then
-                ' The start prompt appears only when 050A reads 0.
-                If getPV("050A") = 0 Then
+                ' The start prompt appears only when the run state 500A reads 0.
+                If getPV("500A") = 0 Then
                     Dim ms As Integer
                     ms = MsgBox("プログラム運転を実行します。" & vbCrLf _
                         & "［熱風発生機やその周辺状況を確認し、安全であることを確認してから運転を開始してください。", vbYesNo + vbCritical + vbQuestion, )
