@@ -277,7 +277,7 @@ Partial Public Class HAPmonitor_v1
     ''' <summary>
     ''' Reads two consecutive registers starting at address (four hex digits) with a Modbus ASCII
     ''' style function 03 request. Returns the combined 32-bit value as a decimal string. Returns
-    ''' Nothing when the port is closed or any step throws.
+    ''' Nothing when the port is closed, and "0" when any step throws.
     ''' </summary>
     Public Function getPV(ByVal address As String) As String
         Dim result As String
@@ -324,6 +324,8 @@ Partial Public Class HAPmonitor_v1
                 Return result
             End If
         Catch ex As Exception
+            ' A read that throws, such as on a dropped line, counts as no reply.
+            Return "0"
         End Try
 
     End Function

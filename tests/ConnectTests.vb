@@ -17,6 +17,13 @@ Public Class ConnectTests
             app.Do(Sub(f) f.Button_COMconnect.PerformClick())
             Assert.Equal({"TabPage1"}, app.Read(AddressOf Pages))
             Assert.True(app.Read(Function(f) f.ComboBox_comport.Enabled And Not f.SerialPort1.IsOpen))
+
+            ' The line drops while connected: every read now throws, and the error poll must still
+            ' find the drop.
+            app.Do(Sub(f) f.Button_COMconnect.PerformClick())
+            Program.StopController()
+            app.WaitFor(Function(f) Not f.SerialPort1.IsOpen And f.TabControl1.TabPages.Count = 1)
+            Assert.Contains(app.Messages, Function(m) m.StartsWith("通信が切断されました。"))
         End Using
     End Sub
 
